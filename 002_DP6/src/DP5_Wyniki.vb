@@ -30,8 +30,8 @@ Public Class DP5_Wyniki
     ''' </summary>
     Dim Ciezar(35), W1(35), W2(35), W3(35), W4(35), Lrob(35) As Single
     ''' <summary>
-    ''' Zapis_JALLETOR_dlaW98 reads each record's last field into Lrob1S. Lrob1, which the footnote
-    ''' matching and footnote text use, is filled only by the Load handler's own read of DP_ZGI.txt.
+    ''' Zapis_JALLETOR_dlaW98 reads each record's last field into Lrob1, which the footnote matching
+    ''' and footnote text use, so the first report's footnotes name the records just read.
     ''' </summary>
     Dim Nazwa_rob(35), Stal(35), Lrob1(35), Zspec1(35), Lrob1S(35), robS(35) As String
 #End Region
@@ -67,7 +67,7 @@ Public Class DP5_Wyniki
     ''' </summary>
     Private Sub tbWelna_Click(ByVal sender As System.Object, ByVal e As EventArgs) Handles tbWelna.Click
         Dim ZolzPP As Integer
-        ZolzPP = Shell(Chr(34) + Application.StartupPath + "\PLYTAR2.exe" + Chr(34) + " " + Chr(34), AppWinStyle.NormalFocus, True)
+        ZolzPP = Shell(Chr(34) + IO.Path.Combine(Application.StartupPath, "PLYTAR2.exe") + Chr(34) + " " + Chr(34), AppWinStyle.NormalFocus, True)
         Oblicz_Weln = True
         Oblicz_PIR = False
         Jeszcze_raz()
@@ -75,8 +75,8 @@ Public Class DP5_Wyniki
 
     ''' <summary>
     ''' Exchanges data with DraroFen.exe through PIRtryb.txt. The file gets 1 on its first line, then
-    ''' Qd, qL200 and N, then Uklad, the formatted L, and TypProf with Wybr_platew and Wybr_t. The
-    ''' first value found in the same file after the program exits is read back as a flag.
+    ''' Qd, qL200 and N, then Uklad, the formatted L, and TypProf with Wybr_platew and Wybr_t. After
+    ''' the program exits, the flag it writes to PLYKon.txt (1 continue, 0 back) is read back.
     ''' </summary>
     Private Sub tbPIR_Click(ByVal sender As System.Object, ByVal e As EventArgs) Handles tbPIR.Click
         Dim Flaga As Integer
@@ -92,11 +92,11 @@ Public Class DP5_Wyniki
         Dim ZolzPP As Integer
 
         ' Without a timeout, Shell waits until DraroFen.exe exits, so the read below happens only
-        ' after the program is done. If the program leaves the file as written, the flag read back
-        ' is the 1 from the first line and the recalculation goes ahead.
-        ZolzPP = Shell(Chr(34) + Application.StartupPath + "\DraroFen.exe" + Chr(34) + " " + Chr(34), AppWinStyle.NormalFocus, True)
+        ' after the program is done. The path is joined with the system's separator so that the
+        ' program runs from, and writes its files into, this application folder.
+        ZolzPP = Shell(Chr(34) + IO.Path.Combine(Application.StartupPath, "DraroFen.exe") + Chr(34) + " " + Chr(34), AppWinStyle.NormalFocus, True)
 
-        FileOpen(2, Application.StartupPath + "\PIRtryb.txt", OpenMode.Input)
+        FileOpen(2, Application.StartupPath + "\PLYKon.txt", OpenMode.Input)
         Input(2, Flaga)
         FileClose(2)
         ' Flag 0 cancels: Oblicz_Weln and Oblicz_PIR keep their previous values and nothing is
@@ -637,7 +637,7 @@ Public Class DP5_Wyniki
                     Input(1, W3(1))
                     Input(1, W4(1))
                     Input(1, Lrob(1))
-                    Input(1, Lrob1S(1))
+                    Input(1, Lrob1(1))
                 End If
             Case 2
                 Input(1, Ile_rek)
@@ -654,7 +654,7 @@ Public Class DP5_Wyniki
                         Input(1, W3(i))
                         Input(1, W4(i))
                         Input(1, Lrob(i))
-                        Input(1, Lrob1S(i))
+                        Input(1, Lrob1(i))
                     Next
                 End If
             Case 3
@@ -664,7 +664,7 @@ Public Class DP5_Wyniki
                 Input(1, W3(1))
                 Input(1, W4(1))
                 Input(1, Lrob(1))
-                Input(1, Lrob1S(1))
+                Input(1, Lrob1(1))
                 Input(1, Sztyw_ta)
                 ' For Uklad 9 to 11 the extra value goes into the local deltas, which is printed
                 ' later on the t+ line.
@@ -762,9 +762,9 @@ Public Class DP5_Wyniki
                 Ciag = "\Z.bmp"
             Case 20
                 Ciag = "\U.bmp"
-            Case 21
-                Ciag = "\C.bmp"
             Case 22
+                Ciag = "\C.bmp"
+            Case 23
                 Ciag = "\C+.bmp"
             Case 31
                 Ciag = "\S.bmp"

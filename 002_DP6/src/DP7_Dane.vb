@@ -415,8 +415,10 @@ n1:
     End Sub
 
     Private Sub Pokaz_Wybra()
-
-
+        chkS350.BackColor = grbStal.BackColor
+        chkS390.BackColor = grbStal.BackColor
+        If StalWyb(0) = 1 Then chkS350.BackColor = Color.Yellow
+        If StalWyb(1) = 1 Then chkS390.BackColor = Color.Yellow
     End Sub
 
     ''' <summary>
