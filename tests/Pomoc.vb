@@ -6,6 +6,7 @@ Imports System.IO
 ''' </summary>
 Public Module Pomoc
     Public ReadOnly Folder As String = Application.StartupPath
+    Private Zegar As Timer
 
     Public Sub Zapisz(Plik As String, ParamArray Linie() As String)
         File.WriteAllText(Path.Combine(Folder, Plik), String.Join(vbCrLf, Linie) & vbCrLf)
@@ -52,16 +53,20 @@ Public Module Pomoc
 
     ''' <summary>
     ''' Answers the dialogs in turn from a timer that ticks inside their modal loops. A step is taken
-    ''' off before it runs, so a dialog it opens is answered by the next step.
+    ''' off and posted to run after the tick, so a dialog it opens is answered by the next step;
+    ''' steps an earlier job left unused are dropped.
     ''' </summary>
     Public Sub Odpowiedz(ParamArray Kroki() As Krok)
         Dim Kolejka As New Queue(Of Krok)(Kroki)
+        If Zegar IsNot Nothing Then Zegar.Dispose()
         Dim t As New Timer With {.Interval = 200}
+        Zegar = t
         AddHandler t.Tick, Sub()
                                If Kolejka.Count = 0 Then t.Stop() : Return
                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
                                    If f.Visible AndAlso Kolejka.Count > 0 AndAlso Kolejka.Peek().Pasuje(f) Then
-                                       Kolejka.Dequeue().Wykonaj(f)
+                                       Dim k = Kolejka.Dequeue()
+                                       f.BeginInvoke(Sub() k.Wykonaj(f))
                                        Exit For
                                    End If
                                Next

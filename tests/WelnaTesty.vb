@@ -65,10 +65,8 @@ Public Class WelnaTesty
     Public Sub EmptyLiningWarnsAndTakesZero()
         Dim f = Otworz(0, "D", 1, 0)
         Dim Teksty As New List(Of String)
-        Odpowiedz(Komunikat(AddressOf Teksty.Add))
+        Odpowiedz(Komunikat(AddressOf Teksty.Add), Komunikat(AddressOf Teksty.Add))
         f.cmbGrubo.Text = ""
-        Application.DoEvents()
-        Odpowiedz(Komunikat(AddressOf Teksty.Add))
         f.btnDalej.PerformClick()
         Assert.Contains("Puste pole - Przyjęto wartość ZERO", Teksty)
         ' Lining 0 takes kv 1.9: 0.5·1070²·1.9/1150.

@@ -67,7 +67,7 @@ Public Class DP5_Wyniki
     ''' </summary>
     Private Sub tbWelna_Click(ByVal sender As System.Object, ByVal e As EventArgs) Handles tbWelna.Click
         Dim ZolzPP As Integer
-        ZolzPP = Shell(Chr(34) + IO.Path.Combine(Application.StartupPath, "PLYTAR2.exe") + Chr(34) + " " + Chr(34), AppWinStyle.NormalFocus, True)
+        ZolzPP = Shell(Chr(34) + IO.Path.Combine(Application.StartupPath, "PLYTAR2.exe") + Chr(34), AppWinStyle.NormalFocus, True)
         Oblicz_Weln = True
         Oblicz_PIR = False
         Jeszcze_raz()
@@ -92,9 +92,10 @@ Public Class DP5_Wyniki
         Dim ZolzPP As Integer
 
         ' Without a timeout, Shell waits until DraroFen.exe exits, so the read below happens only
-        ' after the program is done. The path is joined with the system's separator so that the
-        ' program runs from, and writes its files into, this application folder.
-        ZolzPP = Shell(Chr(34) + IO.Path.Combine(Application.StartupPath, "DraroFen.exe") + Chr(34) + " " + Chr(34), AppWinStyle.NormalFocus, True)
+        ' after the program is done. The path is joined with the system's separator, and passes no
+        ' argument, so that the program starts and runs from, and writes its files into, this
+        ' application folder.
+        ZolzPP = Shell(Chr(34) + IO.Path.Combine(Application.StartupPath, "DraroFen.exe") + Chr(34), AppWinStyle.NormalFocus, True)
 
         FileOpen(2, Application.StartupPath + "\PLYKon.txt", OpenMode.Input)
         Input(2, Flaga)
