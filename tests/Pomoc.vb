@@ -76,21 +76,26 @@ Public Module Pomoc
 
     ''' <summary>
     ''' Clicks, with xdotool, the point at fractions fx, fy of the first window whose title holds
-    ''' Tytul, once it has shown; for a panel program that a job starts and waits for.
+    ''' Tytul, once it has shown, until it is gone; for a panel program that a job starts and waits
+    ''' for.
     ''' </summary>
     Public Function KliknijOkno(Tytul As String, fx As Double, fy As Double) As Task
         Return Task.Run(Sub()
+                            Dim Kliknieto As Boolean = False
                             For i = 1 To 150
                                 Dim Okno As String = Xdotool("search --onlyvisible --name " & Tytul).Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).FirstOrDefault()
-                                If Okno IsNot Nothing Then
-                                    Threading.Thread.Sleep(1500)
+                                If Okno Is Nothing Then
+                                    If Kliknieto Then Return
+                                Else
+                                    ' Again while the window stays, in case a click came before it was ready.
+                                    Threading.Thread.Sleep(1000)
                                     Dim g() As String = Xdotool("getwindowgeometry --shell " & Okno).Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
-                                    Dim w As Integer = CInt(g.First(Function(s) s.StartsWith("WIDTH=")).Substring(6))
-                                    Dim h As Integer = CInt(g.First(Function(s) s.StartsWith("HEIGHT=")).Substring(7))
+                                    Dim w As Integer = CInt(g.First(Function(x) x.StartsWith("WIDTH=")).Substring(6))
+                                    Dim h As Integer = CInt(g.First(Function(x) x.StartsWith("HEIGHT=")).Substring(7))
                                     Xdotool("mousemove --window " & Okno & " " & CInt(w * fx) & " " & CInt(h * fy) & " click 1")
-                                    Return
+                                    Kliknieto = True
                                 End If
-                                Threading.Thread.Sleep(200)
+                                Threading.Thread.Sleep(300)
                             Next
                         End Sub)
     End Function
