@@ -22,8 +22,6 @@ Public Class DaneTesty
         Return Czytaj("DP_ZGI.txt").Split({vbCrLf}, StringSplitOptions.RemoveEmptyEntries)
     End Function
 
-    Private Shared ReadOnly Wroc As Krok = Na(Of DP5_Wyniki)(Sub(w) w.tbWroc.PerformClick())
-
     <Fact>
     Public Sub StartShowsConfiguredLanguageAndFlagRelabels()
         Dim f = Otworz(0, 11, 1, "2.000")

@@ -6,15 +6,9 @@ Imports DP6
 ''' which it starts as their own processes.
 ''' </summary>
 Public Class DialogiTesty
-    Private Shared Function Raport() As String
-        Return WynikiTesty.Raport()
-    End Function
-
     Private Shared Sub Otworz(TypProf As Integer, Uklad As Integer, Pokrycie As Integer, ParamArray Kroki() As Krok)
         WynikiTesty.Otworz(3, TypProf, Uklad, Pokrycie, WynikiTesty.Szuka3, Kroki)
     End Sub
-
-    Private Shared ReadOnly Wroc As Krok = Na(Of DP5_Wyniki)(Sub(w) w.tbWroc.PerformClick())
 
     <Fact>
     Public Sub LapsInRangeAreSavedAndReported()

@@ -1,4 +1,5 @@
 Imports System.IO
+Imports DP6
 
 ''' <summary>
 ''' Test helpers: the application folder's files, answers to the dialogs a job opens while its
@@ -20,13 +21,20 @@ Public Module Pomoc
     ''' JALLETOR.cfg in the layout DP6_Module.Zapisz_cfg writes.
     ''' </summary>
     Public Sub ZapiszCfg(Jezyk As Integer, TypProf As Integer, Uklad As Integer, L As String, Qd As String,
-                         Optional N As String = "5.000", Optional Pokrycie As Integer = 1)
+                         Optional Pokrycie As Integer = 1)
         Zapisz("JALLETOR.cfg", Jezyk & " Jezyk", TypProf & " TypProf", Uklad & " Uklad", "1 0 0 Trzy_stale",
-               L & " rozp_L", "2.500 a", "0.800 W", Qd & " Qd", "1.500 " & N & " QdN_N", "0.500 qL200",
+               L & " rozp_L", "2.500 a", "0.800 W", Qd & " Qd", "1.500 5.000 QdN_N", "0.500 qL200",
                "1 tryb_szukania", "2 1 Nry_wybr_platwi_i_t_od_zera", "3.1 C100_grawitacja", "1.7 C100_unoszenie",
                "4 skrajna_srodkowa", "0 szycie", "8.97 Ie", "0.63 tbl", "35.0 hbl", "8000 broof",
                Pokrycie & " pokrycie", "Hala A", "Platwie B", "0 interwencja_uzytk", "2500.000 abl", "8000.000 broof")
     End Sub
+
+    ''' <summary>
+    ''' The report the results window last wrote, with its line ends as vbLf.
+    ''' </summary>
+    Public Function Raport() As String
+        Return File.ReadAllText(Path.Combine(Folder, "JALLETOR.wyd"), Text.Encoding.Unicode).Replace(vbCrLf, vbLf)
+    End Function
 
     ''' <summary>
     ''' One answer: the form it waits for and what it does there.
@@ -39,6 +47,11 @@ Public Module Pomoc
     Public Function Na(Of T As Form)(Akcja As Action(Of T)) As Krok
         Return New Krok With {.Pasuje = Function(f) TypeOf f Is T, .Wykonaj = Sub(f) Akcja(DirectCast(f, T))}
     End Function
+
+    ''' <summary>
+    ''' Back in the results window.
+    ''' </summary>
+    Public ReadOnly Wroc As Krok = Na(Of DP5_Wyniki)(Sub(w) w.tbWroc.PerformClick())
 
     ''' <summary>
     ''' A message box: hands its text to Akcja and closes it.

@@ -6,19 +6,10 @@ Imports DP6
 ''' stand-in, and the toolbar.
 ''' </summary>
 Public Class WynikiTesty
-    Public Shared Function Raport() As String
-        Return IO.File.ReadAllText(IO.Path.Combine(Folder, "JALLETOR.wyd"), Text.Encoding.Unicode).Replace(vbCrLf, vbLf)
-    End Function
-
     ''' <summary>
     ''' Opens the results window as the main window does, after its start has read JALLETOR.cfg,
     ''' on the DP_ZGI.txt given, and answers it with the steps.
     ''' </summary>
-    Public Shared Sub Otworz(Szuka As Integer, TypProf As Integer, Uklad As Integer, DP_ZGI As String,
-                             ParamArray Kroki() As Krok)
-        Otworz(Szuka, TypProf, Uklad, 1, DP_ZGI, Kroki)
-    End Sub
-
     Public Shared Sub Otworz(Szuka As Integer, TypProf As Integer, Uklad As Integer, Pokrycie As Integer,
                              DP_ZGI As String, ParamArray Kroki() As Krok)
         DaneTesty.Otworz(0, TypProf, Uklad, "2.000", Pokrycie).Close()
@@ -68,8 +59,8 @@ Public Class WynikiTesty
 
     <Fact>
     Public Sub FootnoteOfNegativeLrobNamesItsReinforcement()
-        Otworz(1, 11, 1, "1" & vbCrLf & """Z200x55/48x2.50"",0.067,""S350"",0.9,0.5,0.4,0.3,-2.5,""Z200x55/48x2.50""",
-               Na(Of DP5_Wyniki)(Sub(w) w.tbWroc.PerformClick()))
+        Otworz(1, 11, 1, 1, "1" & vbCrLf & """Z200x55/48x2.50"",0.067,""S350"",0.9,0.5,0.4,0.3,-2.5,""Z200x55/48x2.50""",
+               Wroc)
         Assert.Contains(" *)  na podporach wzmocnienie profilem Z200x55/48x2.50", Raport())
     End Sub
 
@@ -77,7 +68,7 @@ Public Class WynikiTesty
     <InlineData(22, "\Obrazki\C.bmp")>
     <InlineData(23, "\Obrazki\C+.bmp")>
     Public Sub SectionPictureFollowsTheType(TypProf As Integer, Obraz As String)
-        Otworz(3, TypProf, 1, Szuka3, Na(Of DP5_Wyniki)(Sub(w) w.tbWroc.PerformClick()))
+        Otworz(3, TypProf, 1, 1, Szuka3, Wroc)
         Assert.Contains(Folder & Obraz & vbLf, Raport())
     End Sub
 
@@ -85,7 +76,7 @@ Public Class WynikiTesty
     Public Sub PrintPrintWAndExportWriteTheirFiles()
         Dim Pliki = {"W98_druk.png", "W98_drukW.png", "W98_eksport.png"}.Select(Function(p) IO.Path.Combine(Folder, p)).ToList()
         Pliki.ForEach(AddressOf IO.File.Delete)
-        Otworz(3, 11, 1, Szuka3, Na(Of DP5_Wyniki)(Sub(w)
+        Otworz(3, 11, 1, 1, Szuka3, Na(Of DP5_Wyniki)(Sub(w)
                                                      w.tbPrint.PerformClick()
                                                      w.tbPrintW.PerformClick()
                                                      w.tbEMF.PerformClick()
@@ -97,7 +88,7 @@ Public Class WynikiTesty
     <Fact>
     Public Sub HeadingsRebuildTheHeaderAndBackKeepsIt()
         Dim Po As String = ""
-        Otworz(3, 11, 1, Szuka3,
+        Otworz(3, 11, 1, 1, Szuka3,
                Na(Of DP5_Wyniki)(Sub(w) w.tbKoment.PerformClick()),
                Na(Of BP7_Koment)(Sub(k)
                                      k.TextBox1.Text = "Nowy opis"
@@ -111,7 +102,7 @@ Public Class WynikiTesty
                                      k.TextBox1.Text = "Inny"
                                      k.btnWroc.PerformClick()
                                  End Sub),
-               Na(Of DP5_Wyniki)(Sub(w) w.tbWroc.PerformClick()))
+               Wroc)
         Assert.Contains(vbLf & "Nowy opis" & vbLf & "3,55.,12.", Po)
         Assert.Equal(Po, Raport())
         Assert.Equal("Nowy opis", DP6_Module.Nagl4)
@@ -121,7 +112,7 @@ Public Class WynikiTesty
     Public Sub BracingAddAndRemoveRecomputeAndBackUndoes()
         Dim Przyciski As Boolean = True
         Dim Po As String = ""
-        Otworz(3, 11, 1, Szuka3, Na(Of DP5_Wyniki)(Sub(w)
+        Otworz(3, 11, 1, 1, Szuka3, Na(Of DP5_Wyniki)(Sub(w)
                                                      w.tbDodaj_T.PerformClick()
                                                      Po = Raport()
                                                      Przyciski = w.tbDodaj_T.Enabled Or w.tbUsun_T.Enabled
@@ -131,7 +122,7 @@ Public Class WynikiTesty
         Assert.False(Przyciski)
         Assert.Equal(2, DP6_Module.Teznik)
         Assert.True(DP6_Module.Kontynuacja)
-        Otworz(3, 11, 1, Szuka3, Na(Of DP5_Wyniki)(Sub(w)
+        Otworz(3, 11, 1, 1, Szuka3, Na(Of DP5_Wyniki)(Sub(w)
                                                      w.tbUsun_T.PerformClick()
                                                      w.tbWroc.PerformClick()
                                                  End Sub))

@@ -40,8 +40,7 @@ Module W98_prt
     End Function
 
     ''' <summary>
-    ''' Reads a coordinate: empty keeps the last value, "@n" is relative to it. Fields a record
-    ''' lacks read as empty.
+    ''' Reads a coordinate: empty keeps the last value, "@n" is relative to it.
     ''' </summary>
     Function Wsp(Pole As String, Ostatnia As Single) As Single
         Pole = Pole.Trim()
@@ -59,6 +58,7 @@ Module W98_prt
             Pioro.Width = 0.2F
             Dim i As Integer = 0
             Do While i < Rekordy.Length
+                ' Fields a record lacks read as empty.
                 Dim f() As String = (Rekordy(i) & ",,,,,,,,,,,").Split(","c)
                 Select Case f(0).Trim()
                     Case "1"
