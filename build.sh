@@ -5,6 +5,7 @@ set -e
 cd "$(dirname "$0")"
 dotnet build tests/Tests.vbproj -nologo -v quiet
 cd tests/bin
+rm -f wyniki.xml
 export MONO_IOMAP=all
 set +e
 timeout 1800 mono xunit.console.exe Tests.dll -parallel none -xml wyniki.xml

@@ -9,6 +9,8 @@ Public Class DaneTesty
     Public Shared Function Otworz(Jezyk As Integer, TypProf As Integer, Uklad As Integer, Qd As String,
                                   Optional Pokrycie As Integer = 1) As DP7_Dane
         ZapiszCfg(Jezyk, TypProf, Uklad, "6.000", Qd, Pokrycie:=Pokrycie)
+        ' As at a real start, the sheet dialog is new: its fastening choice sets Szycie again.
+        Global.DP6.My.MyProject.Forms.JALLETOR_Tarcza = Nothing
         Dim f As New DP7_Dane
         f.Show()
         Return f
@@ -58,6 +60,10 @@ Public Class DaneTesty
         f.btnZ.PerformClick()
         Assert.Equal(14, DP6_Module.Uklad)
         Assert.True(f.rbtUklad14.Checked)
+        Kliknij(f.rbtUklad5)
+        f.btnC.PerformClick()
+        Assert.Equal(1, DP6_Module.Uklad)
+        Assert.True(f.rbtUklad1.Checked)
         f.Close()
     End Sub
 
@@ -108,16 +114,16 @@ Public Class DaneTesty
 
     <Fact>
     Public Sub ChosenPurlinDialogStoresRestoresAndCancels()
-        Dim f = Otworz(0, 11, 1, "2.000")
+        Dim f = Otworz(0, 11, 10, "2.000")
         Odpowiedz(Na(Of DP6_Wybplatwio)(Sub(d)
-                                           d.cmbPlatwie.SelectedIndex = 4
-                                           d.cmbGrubosci.SelectedIndex = 1
+                                           d.cmbPlatwie.SelectedIndex = 2
+                                           d.cmbGrubosci.SelectedIndex = 2
                                            d.btnDalej.PerformClick()
                                        End Sub), Wroc)
         f.btnWybrana.PerformClick()
-        Assert.Equal("Z200x55/48x3.00", DP6_Module.Wybr_platew_naz)
-        ' Weight of Z200x55/48 at 3.00 mm: 3·(200 + 55 + 48 + 40) mm² · 78.5 kN/m³.
-        Assert.StartsWith("0.0807765,", Rekordy()(0))
+        Assert.Equal("Z200x53/48x2.00 (3.00)", DP6_Module.Wybr_platew_naz)
+        ' Weight of Z200x53/48 at the pair's first thickness, 2.00 mm: 2·(200 + 53 + 48 + 40) mm² · 78.5 kN/m³.
+        Assert.Matches("^0\.05353\d*,.*,""Z200x53/48x2\.00"",", Rekordy()(0))
         Dim Przed = Czytaj("DP_ZGI.txt")
         Dim Wybor As String = ""
         Odpowiedz(Na(Of DP6_Wybplatwio)(Sub(d)
@@ -125,7 +131,7 @@ Public Class DaneTesty
                                            d.btnWroc.PerformClick()
                                        End Sub))
         f.btnWybrana.PerformClick()
-        Assert.Equal("Z200x55/48 3.00", Wybor)
+        Assert.Equal("Z200x53/48 2.00 (3.00)", Wybor)
         Assert.False(DP6_Module.Kontynuacja)
         Assert.Equal(Przed, Czytaj("DP_ZGI.txt"))
         f.Close()

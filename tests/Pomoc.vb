@@ -54,6 +54,13 @@ Public Module Pomoc
     Public ReadOnly Wroc As Krok = Na(Of DP5_Wyniki)(Sub(w) w.tbWroc.PerformClick())
 
     ''' <summary>
+    ''' Step k, taken only once Warunek holds.
+    ''' </summary>
+    Public Function Gdy(Warunek As Func(Of Boolean), k As Krok) As Krok
+        Return New Krok With {.Pasuje = Function(f) Warunek() AndAlso k.Pasuje(f), .Wykonaj = k.Wykonaj}
+    End Function
+
+    ''' <summary>
     ''' A message box: hands its text to Akcja and closes it.
     ''' </summary>
     Public Function Komunikat(Akcja As Action(Of String)) As Krok
@@ -88,15 +95,15 @@ Public Module Pomoc
     End Sub
 
     ''' <summary>
-    ''' Clicks, with xdotool, the point at fractions fx, fy of the first window whose title holds
-    ''' Tytul, once it has shown, until it is gone; for a panel program that a job starts and waits
-    ''' for.
+    ''' Clicks, with xdotool, the point at fractions fx, fy of the first top-level window whose title
+    ''' holds Tytul, once it has shown, until it is gone; for a panel program that a job starts and
+    ''' waits for.
     ''' </summary>
     Public Function KliknijOkno(Tytul As String, fx As Double, fy As Double) As Task
         Return Task.Run(Sub()
                             Dim Kliknieto As Boolean = False
                             For i = 1 To 150
-                                Dim Okno As String = Xdotool("search --onlyvisible --name " & Tytul).Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).FirstOrDefault()
+                                Dim Okno As String = Xdotool("search --maxdepth 1 --onlyvisible --name " & Tytul).Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).FirstOrDefault()
                                 If Okno Is Nothing Then
                                     If Kliknieto Then Return
                                 Else
@@ -110,8 +117,19 @@ Public Module Pomoc
                                 End If
                                 Threading.Thread.Sleep(300)
                             Next
+                            ' A window that took no click is ended, so the job waiting for it goes on.
+                            Xdotool("search --maxdepth 1 --onlyvisible --name " & Tytul & " windowkill")
                         End Sub)
     End Function
+
+    ''' <summary>
+    ''' A real mouse click, with xdotool, in the middle of a toolbar button; it is handled once the
+    ''' step that asks for it has returned.
+    ''' </summary>
+    Public Sub KliknijMysza(Przycisk As ToolStripItem)
+        Dim p = Przycisk.Owner.PointToScreen(New Point(Przycisk.Bounds.X + Przycisk.Width \ 2, Przycisk.Bounds.Y + Przycisk.Height \ 2))
+        Xdotool("mousemove " & p.X & " " & p.Y & " click 1")
+    End Sub
 
     Private Function Xdotool(Argumenty As String) As String
         Dim p = Process.Start(New ProcessStartInfo("xdotool", Argumenty) With {.UseShellExecute = False, .RedirectStandardOutput = True})

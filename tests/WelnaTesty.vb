@@ -61,14 +61,17 @@ Public Class WelnaTesty
         Assert.Equal(Przed, Czytaj("PLY.cfg"))
     End Sub
 
-    <Fact>
-    Public Sub EmptyLiningWarnsAndTakesZero()
+    <Theory>
+    <InlineData("", "Puste pole - Przyjęto wartość ZERO")>
+    <InlineData("abc", "Podany ciąg znaków nie tworzy liczby")>
+    Public Sub EmptyOrWrongLiningWarnsAndTakesZero(Grubosc As String, Tekst As String)
         Dim f = Otworz(0, "D", 1, 0)
         Dim Teksty As New List(Of String)
-        Odpowiedz(Komunikat(AddressOf Teksty.Add), Komunikat(AddressOf Teksty.Add))
-        f.cmbGrubo.Text = ""
+        Odpowiedz(Enumerable.Repeat(Komunikat(AddressOf Teksty.Add), 4).ToArray())
+        f.cmbGrubo.Text = Grubosc
         f.btnDalej.PerformClick()
-        Assert.Contains("Puste pole - Przyjęto wartość ZERO", Teksty)
+        Assert.StartsWith(Tekst, Teksty(0))
+        Assert.Equal("1", Czytaj("PLYKon.txt"))
         ' Lining 0 takes kv 1.9: 0.5·1070²·1.9/1150.
         Assert.Equal("945.8", Linia(9))
         Assert.Equal("0.00", Linia(10))

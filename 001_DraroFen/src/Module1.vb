@@ -63,7 +63,7 @@ Jump:
                 WyjscieSng = False
                 Exit Function
             Case Else
-                MsgBox(b + " " + Format(Err, ""), vbExclamation, "TORTATO")
+                MsgBox(b + " " + Format(Err.Number, ""), vbExclamation, "TORTATO")
         End Select
     End Function
     ''' <summary>

@@ -247,7 +247,7 @@ Bdzialu:
                 btnWroc.Text = "wróć"
                 Label1.Text = "Wybierz grubość okładziny wewnętrznej"
                 Label5.Text = "Wybierz typ płyty"
-            Case 1
+            Case 1, 3
                 Me.Text = "DraroFen panels"
                 btnDalej.Text = "continue"
                 btnWroc.Text = "back"

@@ -67,6 +67,7 @@ Public Class DP5_Wyniki
     ''' </summary>
     Private Sub tbWelna_Click(ByVal sender As System.Object, ByVal e As EventArgs) Handles tbWelna.Click
         Dim ZolzPP As Integer
+        ToolStrip1.Capture = False
         ZolzPP = Shell(Chr(34) + IO.Path.Combine(Application.StartupPath, "PLYTAR2.exe") + Chr(34), AppWinStyle.NormalFocus, True)
         Oblicz_Weln = True
         Oblicz_PIR = False
@@ -95,6 +96,7 @@ Public Class DP5_Wyniki
         ' after the program is done. The path is joined with the system's separator, and passes no
         ' argument, so that the program starts and runs from, and writes its files into, this
         ' application folder.
+        ToolStrip1.Capture = False
         ZolzPP = Shell(Chr(34) + IO.Path.Combine(Application.StartupPath, "DraroFen.exe") + Chr(34), AppWinStyle.NormalFocus, True)
 
         FileOpen(2, Application.StartupPath + "\PLYKon.txt", OpenMode.Input)
@@ -1296,12 +1298,14 @@ Public Class DP5_Wyniki
 
     ''' <summary>
     ''' Back: undoes this window's bracing change through Userteznik (see tbDodaj_T_Click) and turns
-    ''' the wool addition off. It then saves the settings and closes with Kontynuacja True.
+    ''' the sheet, wool and PIR additions off. It then saves the settings and closes with Kontynuacja True.
     ''' </summary>
     Private Sub tbWroc_Click(ByVal sender As System.Object, ByVal e As EventArgs) Handles tbWroc.Click
         Teznik = Teznik - Userteznik
         Userteznik = 0
         Oblicz_Weln = False
+        Oblicz_Tar = False
+        Oblicz_PIR = False
         Zapisz_cfg()
         Kontynuacja = True
         Me.Close()

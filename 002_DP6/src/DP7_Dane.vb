@@ -667,9 +667,13 @@ n1:
                 rbtUklad12.Visible = 0
                 rbtUklad13.Visible = 0
                 rbtUklad14.Visible = 0
-                ' The other types hide systems 5 to 14 and fold them back onto 2, 3 or 4. For
-                ' example, Uklad 10 becomes 3. Uklad 5 is not remapped.
+                ' The other types hide systems 5 to 14 and fold them back onto 1, 2, 3 or 4. For
+                ' example, Uklad 10 becomes 3 and Uklad 5 becomes 1.
                 Select Case Uklad
+                    Case 5
+                        Uklad = 1
+                        rbtUklad1.BackColor = Color.Yellow
+                        rbtUklad1.Checked = True
                     Case 6, 9
                         Uklad = 2
                         rbtUklad2.BackColor = Color.Yellow

@@ -234,6 +234,7 @@ Public Class JALLETOR_Tarcza
         Wybr_bla_nr = cmbBlachy.SelectedIndex + 1
         Oblicz_Tar = True
         TrybTarczy = 1
+        Kontynuacja = True
         Me.Close()
 
     End Sub
@@ -263,6 +264,7 @@ Public Class JALLETOR_Tarcza
     End Sub
 
     Private Sub btnWroc_Click(sender As Object, e As EventArgs) Handles btnWroc.Click
+        Kontynuacja = False
         Me.Close()
     End Sub
 

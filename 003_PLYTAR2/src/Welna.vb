@@ -78,11 +78,11 @@ Public Class Welna
         Return CSng(Txt)
 
 ' Any conversion error jumps here through On Error; the result is set to 0 and the warning shown,
-' the second time with the error appended.
+' the second time with the error number appended.
 Nieliczba:
         MsgBox(Kom, vbExclamation Or vbOKOnly, "UWAGA!")
         CzytajSng = CInt(0)
-        MsgBox(Kom & " " & Format(Err, ""), vbExclamation Or vbOKOnly, "UWAGA!")
+        MsgBox(Kom & " " & Format(Err.Number, ""), vbExclamation Or vbOKOnly, "UWAGA!")
 
     End Function
 
@@ -222,7 +222,7 @@ Nieliczba:
                 Label15.Text = "Liczba łączników panel/fundament"
 
 
-            Case 1
+            Case 1, 3
                 Me.Text = "Multilayer slabs with mineral wool core"
                 btnWroc.Text = "back"
                 btnDalej.Text = "continue"

@@ -64,6 +64,8 @@ Module ZETGDPP
         Dim Iz(4), t(4) As Single
         Dim Nazwa As String = ""
         Dim Wiersz As Integer = 0
+        ' Uklad 9 to 11 offer thickness pairs; the first thickness of pair Wybr_t is column Wybr_t \ 2.
+        Dim Kolumna As Integer = If(Uklad > 8 And Uklad < 12, Wybr_t \ 2, Wybr_t)
         FileOpen(1, IO.Path.Combine(Folder, Tabela), OpenMode.Input)
         Do Until EOF(1)
             Input(1, h) : Input(1, bd) : Input(1, hd)
@@ -75,7 +77,7 @@ Module ZETGDPP
                 For Each fy In Stale
                     Dim Wyn = Sprawdz(Nazwa, h, bd, hd, Iz(k), t(k), fy)
                     Wszystkie.Add(Wyn)
-                    If Wiersz = Wybr_platew And k = Wybr_t And fy = Stale(Stale.Count - 1) Then Wybrana = Wyn
+                    If Wiersz = Wybr_platew And k = Kolumna And fy = Stale(Stale.Count - 1) Then Wybrana = Wyn
                 Next
             Next
             Wiersz += 1
