@@ -122,7 +122,8 @@ Public Class DaneTesty
                                        End Sub), Wroc)
         f.btnWybrana.PerformClick()
         Assert.Equal("Z200x53/48x2.00 (3.00)", DP6_Module.Wybr_platew_naz)
-        ' Weight of Z200x53/48 at the pair's first thickness, 2.00 mm: 2·(200 + 53 + 48 + 40) mm² · 78.5 kN/m³.
+        ' Weight of Z200x53/48 at the pair's first thickness, 2.00 mm:
+        ' 2·(200 + 53 + 48 + 40) mm² · 78.5 kN/m³.
         Assert.Matches("^0\.05353\d*,.*,""Z200x53/48x2\.00"",", Rekordy()(0))
         Dim Przed = Czytaj("DP_ZGI.txt")
         Dim Wybor As String = ""

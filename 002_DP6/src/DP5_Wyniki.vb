@@ -1298,7 +1298,8 @@ Public Class DP5_Wyniki
 
     ''' <summary>
     ''' Back: undoes this window's bracing change through Userteznik (see tbDodaj_T_Click) and turns
-    ''' the sheet, wool and PIR additions off. It then saves the settings and closes with Kontynuacja True.
+    ''' the sheet, wool and PIR additions off. It then saves the settings and closes with
+    ''' Kontynuacja True.
     ''' </summary>
     Private Sub tbWroc_Click(ByVal sender As System.Object, ByVal e As EventArgs) Handles tbWroc.Click
         Teznik = Teznik - Userteznik
