@@ -9,8 +9,10 @@ Public Class DaneTesty
     Public Shared Function Otworz(Jezyk As Integer, TypProf As Integer, Uklad As Integer, Qd As String,
                                   Optional Pokrycie As Integer = 1) As DP7_Dane
         ZapiszCfg(Jezyk, TypProf, Uklad, "6.000", Qd, Pokrycie:=Pokrycie)
-        ' As at a real start, the sheet dialog is new: its fastening choice sets Szycie again.
+        ' As at a real start, the sheet dialog is new: its fastening choice sets Szycie again; and
+        ' so is the purlin dialog, with no thickness list yet.
         Global.DP6.My.MyProject.Forms.JALLETOR_Tarcza = Nothing
+        Global.DP6.My.MyProject.Forms.DP6_Wybplatwio = Nothing
         Dim f As New DP7_Dane
         f.Show()
         Return f
@@ -115,18 +117,21 @@ Public Class DaneTesty
     <Fact>
     Public Sub ChosenPurlinDialogStoresRestoresAndCancels()
         Dim f = Otworz(0, 11, 10, "2.000")
+        Dim Wybor As String = ""
         Odpowiedz(Na(Of DP6_Wybplatwio)(Sub(d)
+                                           Wybor = d.cmbPlatwie.Text & " " & d.cmbGrubosci.Text
                                            d.cmbPlatwie.SelectedIndex = 2
                                            d.cmbGrubosci.SelectedIndex = 2
                                            d.btnDalej.PerformClick()
                                        End Sub), Wroc)
         f.btnWybrana.PerformClick()
+        ' JALLETOR.cfg holds profile 2 and thickness 1.
+        Assert.Equal("Z200x53/48 1.50 (2.50)", Wybor)
         Assert.Equal("Z200x53/48x2.00 (3.00)", DP6_Module.Wybr_platew_naz)
         ' Weight of Z200x53/48 at the pair's first thickness, 2.00 mm:
         ' 2·(200 + 53 + 48 + 40) mm² · 78.5 kN/m³.
         Assert.Matches("^0\.05353\d*,.*,""Z200x53/48x2\.00"",", Rekordy()(0))
         Dim Przed = Czytaj("DP_ZGI.txt")
-        Dim Wybor As String = ""
         Odpowiedz(Na(Of DP6_Wybplatwio)(Sub(d)
                                            Wybor = d.cmbPlatwie.Text & " " & d.cmbGrubosci.Text
                                            d.btnWroc.PerformClick()

@@ -39,6 +39,7 @@ Public Class DialogiTesty
         Assert.Equal({"Niedopuszczalny zakres zmiany zakładu"}, Teksty)
         Assert.True(Otwarty)
         Assert.StartsWith("0.10" & vbCrLf, Czytaj("Z_Zakl.dan"))
+        Assert.EndsWith("0.12  0.15  0.10  0.025" & vbCrLf, Czytaj("Z_Zakl.dan"))
     End Sub
 
     Private Shared ReadOnly Blacha As Krok = Na(Of JALLETOR_Tarcza)(Sub(t)

@@ -76,4 +76,18 @@ Public Class WelnaTesty
         Assert.Equal("945.8", Linia(9))
         Assert.Equal("0.00", Linia(10))
     End Sub
+
+    <Fact>
+    Public Sub EmptyOrWrongCountsWarnAndTakeZero()
+        Dim f = Otworz(0, "S", 2, 1)
+        Dim Teksty As New List(Of String)
+        Odpowiedz(Enumerable.Repeat(Komunikat(AddressOf Teksty.Add), 4).ToArray())
+        f.TextBox2.Text = ""
+        f.TextBox4.Text = "abc"
+        f.TextBox5.Text = ""
+        f.btnDalej.PerformClick()
+        Assert.Equal(4, Teksty.Count)
+        Assert.Equal("1", Czytaj("PLYKon.txt"))
+        Assert.Equal({"0,Ile_plat", "0,ck2", "0,nf", "1144.9"}, {Linia(4), Linia(7), Linia(8), Linia(9)})
+    End Sub
 End Class

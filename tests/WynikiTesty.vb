@@ -44,6 +44,8 @@ Public Class WynikiTesty
         If Szuka = 3 Then
             Assert.Contains("Sprawdzana płatew:   " & DP6_Module.Wybr_platew_naz, Tekst)
             Assert.Contains("W1 (Qd)   " & Format(100 * Val(r(0)(1)), "##0") & "%", Tekst)
+            ' System 1 has no laps, so no lap picture.
+            Assert.DoesNotContain("\Obrazki\.bmp", Tekst)
         Else
             Assert.Equal(r.Count - 1, CInt(r(0)(0)))
             For Each p In r.Skip(1)

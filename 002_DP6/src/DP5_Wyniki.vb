@@ -962,10 +962,10 @@ Public Class DP5_Wyniki
                     kan.WriteLine(Msgtxt(21))
                     Akty = 91.5
                 End If
-                ' Each footnote code from 1 to 4 is printed once, for the first of records 1 to 30
+                ' Each footnote code from 1 to 4 is printed once, for the first of records 1 to 35
                 ' that carries it, in code order. These loops also run when Ile_rek is 0, using
                 ' whatever Zspec still holds.
-                For II = 1 To 30
+                For II = 1 To 35
                     If Zspec(II) = 1 Then
                         kan.WriteLine("3,15.," + NaszFor(Akty, "##0.0") + ",1,1.7,3.5,1.,0.,0,0,0,400,5")
                         Ciag = Zspec1(II) + "  " + Msgtxt(25) + Lrob1(II)
@@ -974,7 +974,7 @@ Public Class DP5_Wyniki
                         Exit For
                     End If
                 Next II
-                For II = 1 To 30
+                For II = 1 To 35
                     If Zspec(II) = 2 Then
                         kan.WriteLine("3,15.," + NaszFor(Akty, "##0.0") + ",1,1.7,3.5,1.,0.,0,0,0,400,5")
                         Ciag = Zspec1(II) + "  " + Msgtxt(25) + Lrob1(II)
@@ -983,7 +983,7 @@ Public Class DP5_Wyniki
                         Exit For
                     End If
                 Next II
-                For II = 1 To 30
+                For II = 1 To 35
                     If Zspec(II) = 3 Then
                         kan.WriteLine("3,15.," + NaszFor(Akty, "##0.0") + ",1,1.7,3.5,1.,0.,0,0,0,400,5")
                         Ciag = Zspec1(II) + "  " + Msgtxt(25) + Lrob1(II)
@@ -992,7 +992,7 @@ Public Class DP5_Wyniki
                         Exit For
                     End If
                 Next II
-                For II = 1 To 30
+                For II = 1 To 35
                     If Zspec(II) = 4 Then
                         kan.WriteLine("3,15.," + NaszFor(Akty, "##0.0") + ",1,1.7,3.5,1.,0.,0,0,0,400,5")
                         Ciag = Zspec1(II) + "  " + Msgtxt(25) + Lrob1(II)
@@ -1114,7 +1114,6 @@ Public Class DP5_Wyniki
                     kan.WriteLine(Msgtxt(38))
                     Akty += 3.5 + 3.5
                     RangeSP = Akty
-                End If
                 ' The cases cover Uklad 5 to 14. Each chooses which Zak entries to show, the
                 ' fourth number of the picture record (ds) and the lap bitmap name. Values are
                 ' Zak(k) * 1000 * L in the "###0" format, so Zak(1) = 0.1 and L = 6.000 give "Z =
@@ -1192,6 +1191,7 @@ Public Class DP5_Wyniki
                 kan.WriteLine("5,1.," + NaszFor(Akty, "##0.0") + ds + ",17.8")
                 kan.WriteLine(Application.StartupPath & "\Obrazki\" + RangeS1 + ".bmp")
                 Akty += 18
+                End If
             End If
         End If
         Range1 = Akty

@@ -181,6 +181,7 @@ Public Class DP5_Zaklad
                 With txb12
                     .Text = NaszFor(1000 * L * Zak(7), "###0")
                 End With
+                Linia1 = "mm  (min: " + NaszFor(100 * L, "####0") + ", max: "
                 Label22.Text = Linia1 + Linia2
                 Rysunek = "Rys4t"
                 txb11.Visible = True
@@ -231,8 +232,9 @@ Public Class DP5_Zaklad
 
         ' Rysunek ukladu laskowego
         Plik = New FileStream(Application.StartupPath + "\Zaklady\" + Rysunek + ".bmp", FileMode.Open, FileAccess.Read)
-        ' Image.FromStream needs its stream to stay open while the image is in use.
-        PictureBox1.Image = Image.FromStream(Plik)
+        ' The picture is copied out of the stream, so the stream is closed at once.
+        PictureBox1.Image = New Bitmap(Image.FromStream(Plik))
+        Plik.Close()
 
     End Sub
 

@@ -321,9 +321,9 @@ Module DP6_Module
                 Print(1, "65.0       hbl" & vbCrLf)
                 Print(1, "8000       broof" & vbCrLf)
                 Print(1, "2500       a" & vbCrLf)
-                ' C_D goes through Format alone, so its decimal separator follows the current
-                ' locale.
-                Print(1, "1," & Format(C_D, "###0.0") & "       blacha0_wełna1" & vbCrLf)
+                ' C_D goes through NaszFor like the other decimals, so it keeps a dot next to the
+                ' comma that separates it from the 1.
+                Print(1, "1," & NaszFor(C_D, "###0.0") & "       blacha0_wełna1" & vbCrLf)
                 Print(1, Userteznik, "      usertez" & vbCrLf)
         End Select
         FileClose(1)

@@ -122,8 +122,12 @@ Public Class DP6_Wybplatwio
         ' Only the upper bound is clamped. For example, a stored Wybr_platew of 25 with TypProf 11
         ' (19 items) becomes 18, "Z400x85/75".
         If DP6_Module.Wybr_platew > cmbPlatwie.Items.Count - 1 Then DP6_Module.Wybr_platew = CInt(cmbPlatwie.Items.Count) - 1
-        ' The text is taken from the list itself, so it matches an item exactly.
+        ' The text is taken from the list itself, so it matches an item exactly. Setting it runs
+        ' the profile-change handler, which takes the thickness index from the list as it stands,
+        ' so the stored index is put back for Pokaz_tJALLETOR to restore.
+        Dim Wybr_t As Integer = DP6_Module.Wybr_t
         cmbPlatwie.Text = cmbPlatwie.Items.Item(DP6_Module.Wybr_platew).ToString
+        DP6_Module.Wybr_t = Wybr_t
 
         Pokaz_tJALLETOR()
     End Sub

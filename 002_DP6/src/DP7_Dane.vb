@@ -197,9 +197,10 @@ Public Class DP7_Dane
 
         '---  skala obciążeń
         Dim fs As New IO.FileStream(Application.StartupPath & "\" & tx, IO.FileMode.Open, IO.FileAccess.Read)
-        ' The stream is not closed here. An image built by Image.FromStream reads from its stream
-        ' for as long as the image is used.
-        PictureBox10.Image = Image.FromStream(fs)
+        ' The picture is copied out of the stream, so the stream is closed at once and a flag
+        ' click leaves no file open.
+        PictureBox10.Image = New Bitmap(Image.FromStream(fs))
+        fs.Close()
 
     End Sub
 
@@ -511,8 +512,9 @@ n1:
         Print(1, NaszFor(Zak(1), "#0.00") & vbCrLf)
         Print(1, NaszFor(Zak(2), "#0.00") & "  " & NaszFor(Zak(3), "#0.00") & "  " & NaszFor(Zak(4), "#0.00") & vbCrLf)
         Print(1, NaszFor(Zak(5), "#0.00") & "  " & NaszFor(Zak(6), "#0.00") & "  " & NaszFor(Zak(7), "#0.00") & vbCrLf)
-        ' Zak(10) alone is written with three decimals. All other values use two.
-        Print(1, NaszFor(Zak(8), "#0.00") & "  " & NaszFor(Zak(9), "#0.00") & "  " & NaszFor(Zak(10), "#0.000") & "  " & NaszFor(Zak(11), "#0.00") & vbCrLf)
+        ' Zak(11) alone is written with three decimals, so 0.025 stays whole. All other values
+        ' use two.
+        Print(1, NaszFor(Zak(8), "#0.00") & "  " & NaszFor(Zak(9), "#0.00") & "  " & NaszFor(Zak(10), "#0.00") & "  " & NaszFor(Zak(11), "#0.000") & vbCrLf)
 
         FileClose(1)
 

@@ -111,12 +111,13 @@ Nieliczba:
         twewn = CzytajSng(cmbGrubo.Text)
         ' okr. licz. liczby plyt na dlugosci
         nty = Int(L / 1.15 + 0.5)
-        mty = CInt(TextBox2.Text)
+        mty = CzytajSng(TextBox2.Text)
 
         ' ck(2) and nf are refreshed only when the second pair or foundation fixing is active;
-        ' otherwise the last value is kept and still written to the file.
-        If nk = 2 Then ck(2) = CSng(TextBox4.Text)
-        If Zamoc_fund = 1 Then nf = TextBox5.Text
+        ' otherwise the last value is kept and still written to the file. Like the lining, an
+        ' empty or non-numeric box gives the warning and counts as zero.
+        If nk = 2 Then ck(2) = CzytajSng(TextBox4.Text)
+        If Zamoc_fund = 1 Then nf = CzytajSng(TextBox5.Text)
 
 
         ' ... SI (w jednostkach tony/kratki)
