@@ -280,7 +280,7 @@ Bdzialu:
         cmbGrubo.Text = cmbGrubo.Items(IndexGr).ToString
     End Sub
 
-    Private Sub cmbGrubo_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbGrubo.SelectedIndexChanged, cmbGrubo.SelectedIndexChanged
+    Private Sub cmbGrubo_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbGrubo.SelectedIndexChanged
         IndexGr = cmbGrubo.SelectedIndex
         twewn = CzytajSng(cmbGrubo.Text)
     End Sub

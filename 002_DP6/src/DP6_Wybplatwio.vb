@@ -323,7 +323,7 @@ Public Class DP6_Wybplatwio
         Me.Close()
     End Sub
 
-    Private Sub BbtnWroc_Click(sender As Object, e As EventArgs) Handles btnWroc.Click
+    Private Sub btnWroc_Click(sender As Object, e As EventArgs) Handles btnWroc.Click
         ' Going back leaves Wybr_platew, Wybr_t and Wybr_platew_naz as they were, but any profile
         ' changes already made through the list have been written to them.
         DP6_Module.Kontynuacja = False

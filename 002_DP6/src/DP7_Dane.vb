@@ -4,7 +4,7 @@
 ''' search modes.
 ''' </summary>
 Public Class DP7_Dane
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub DP7_Dane_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' The version text and all settings come from outside the form. Czytaj_cfg must run before
         ' Adapta because Adapta indexes images and texts by Jezyk.
@@ -216,7 +216,7 @@ Public Class DP7_Dane
 
         FileOpen(1, Application.StartupPath & "\JALLETOR.cfg", OpenMode.Input)
 
-        ' Jezyk comes first, and everything language-dependent in Form1_Load relies on it.
+        ' Jezyk comes first, and everything language-dependent in DP7_Dane_Load relies on it.
         Input(1, Jezyk)
         Input(1, txt)
         Input(1, TypProf)

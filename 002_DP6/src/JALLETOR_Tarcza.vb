@@ -159,7 +159,7 @@ Public Class JALLETOR_Tarcza
     ''' This handler and rbtFalda1_CheckedChanged set the same multiplier: 1.0 for every rib and 0.2
     ''' otherwise. Because of this, the value agrees whichever handler fires last.
     ''' </summary>
-    Private Sub rbtFalada0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles rbtFalda0.CheckedChanged
+    Private Sub rbtFalda0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles rbtFalda0.CheckedChanged
         If rbtFalda0.Checked = True Then
             Szycie = 1.0#
         Else

@@ -103,7 +103,7 @@ Nieliczba:
     End Sub
 
     ''' <summary>
-    ''' Reads the inputs, computes Si, writes every choice to PLY.cfg in the order Form1_Load reads
+    ''' Reads the inputs, computes Si, writes every choice to PLY.cfg in the order Welna_Load reads
     ''' them back, sets the PLYKon.txt flag to 1 and closes.
     ''' </summary>
     Private Sub btnDalej_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDalej.Click
@@ -158,7 +158,7 @@ Nieliczba:
         End Select
 
 
-        ' Each numeric line is a value, a comma and a label; Form1_Load reads the value with Input
+        ' Each numeric line is a value, a comma and a label; Welna_Load reads the value with Input
         ' and drops the label with LineInput, so order and format must match it.
         FileOpen(2, Application.StartupPath & "\PLY.cfg", OpenMode.Output)
         Print(2, Panel & vbNewLine)
@@ -187,7 +187,7 @@ Nieliczba:
         Me.Close()
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Welna_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         FileOpen(2, Application.StartupPath & "\JALLETOR.cfg", OpenMode.Input)
         Input(2, Jezyk)
