@@ -225,14 +225,14 @@ Bdzialu:
     ''' at the end.
     ''' </summary>
     Private Sub PIR1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim ssXX As String = " "
+        Dim ss As String = " "
         FileOpen(1, Application.StartupPath & "\JALLETOR.cfg", OpenMode.Input)
 
         Input(1, Jezyk)     '0-polski 1-angielski
         FileClose(1)
         FileOpen(1, Application.StartupPath & "\PIRtryb.txt", OpenMode.Input)
         Input(1, Tryb) : Input(1, Qd) : Input(1, q_L200) : Input(1, Nx) : Input(1, Uklad)
-        Input(1, ssXX) : Input(1, Lplat) : Input(1, ssXX)
+        Input(1, ss) : Input(1, Lplat) : Input(1, ss)
         Input(1, TypProf) : Input(1, Wybr_platew) : Input(1, Wybr_t)
         FileClose(1)
         Czytaj_cfg()

@@ -502,73 +502,73 @@ Public Class DP5_Wyniki
     End Sub
     ''' <summary>
     ''' Rewrites a section name in place. It inserts "+" after the first character, then reads three
-    ''' characters at index 2 as Waga and four at index 6 as Sciana. Example: "X200x2.50" becomes
-    ''' "X+200x2.50" with Waga "200" and Sciana "2.50". TypProf 32 then gives "X+200x71x2.50", and
-    ''' TypProf 31 gives "X+200x2.50x70:". The original name needs at least nine characters, or
-    ''' Substring throws.
+    ''' characters at index 2 as Wysokosc and four at index 6 as Sciana. Example: "X200x2.50"
+    ''' becomes "X+200x2.50" with Wysokosc "200" and Sciana "2.50". TypProf 32 then gives
+    ''' "X+200x71x2.50", and TypProf 31 gives "X+200x2.50x70:". The original name needs at least
+    ''' nine characters, or Substring throws.
     ''' </summary>
     Private Sub Popraw_nazwe(ByRef robS)
-        Dim Waga, Sciana, Prefix As String
-        Waga = ""
+        Dim Wysokosc, Sciana, Wstawka As String
+        Wysokosc = ""
         Sciana = ""
-        Prefix = ""
+        Wstawka = ""
         ' robS has no declared type, so these String calls are bound late, at run time.
         robS = robS.Insert(1, "+")
-        Waga = robS.Substring(2, 3)
+        Wysokosc = robS.Substring(2, 3)
         Sciana = robS.Substring(6, 4)
         ' TypProf 23 matches no case here, so only the "+" is inserted.
         Select Case TypProf
             Case 31
-                Prefix = "x70:"
-                robS = robS.insert(10, Prefix)
+                Wstawka = "x70:"
+                robS = robS.insert(10, Wstawka)
             Case 32
-                ' An unmatched Waga or Sciana leaves Prefix empty, so only "x" is inserted at
+                ' An unmatched Wysokosc or Sciana leaves Wstawka empty, so only "x" is inserted at
                 ' index 6.
-                Select Case Waga
+                Select Case Wysokosc
                     Case "200"
                         Select Case Sciana
                             Case "1.50", "2.00"
-                                Prefix = "70"
+                                Wstawka = "70"
                             Case "2.50"
-                                Prefix = "71"
+                                Wstawka = "71"
                             Case "3.00"
-                                Prefix = "73"
+                                Wstawka = "73"
                             Case "3.50"
-                                Prefix = "76"
+                                Wstawka = "76"
                         End Select
                     Case "230"
                         Select Case Sciana
                             Case "1.50"
-                                Prefix = "81"
+                                Wstawka = "81"
                             Case "2.00"
-                                Prefix = "83"
+                                Wstawka = "83"
                             Case "2.50"
-                                Prefix = "70"
+                                Wstawka = "70"
                             Case "3.00"
-                                Prefix = "74"
+                                Wstawka = "74"
                             Case "3.50"
-                                Prefix = "75"
+                                Wstawka = "75"
                         End Select
                     Case "260"
                         Select Case Sciana
                             Case "2.50"
-                                Prefix = "70"
+                                Wstawka = "70"
                             Case "3.00"
-                                Prefix = "72"
+                                Wstawka = "72"
                             Case "3.50"
-                                Prefix = "74"
+                                Wstawka = "74"
                         End Select
                     Case "300", "350"
                         Select Case Sciana
                             Case "2.50"
-                                Prefix = "74"
+                                Wstawka = "74"
                             Case "3.00"
-                                Prefix = "76"
+                                Wstawka = "76"
                             Case "3.50"
-                                Prefix = "78"
+                                Wstawka = "78"
                         End Select
                 End Select
-                robS = robS.insert(6, Prefix + "x")
+                robS = robS.insert(6, Wstawka + "x")
         End Select
     End Sub
 
@@ -619,8 +619,8 @@ Public Class DP5_Wyniki
     ''' </summary>
     Private Sub Zapis_JALLETOR_dlaW98()
         Dim Range1, Range2 As Single
-        Dim RangeSP, deltas, tplus As Single
-        Dim Ciag, RangeS1, X, ds As String
+        Dim AktyZ, deltas, tplus As Single
+        Dim Ciag, Rysunek, X, ds As String
         Dim i As Integer = 0
         FileOpen(1, Application.StartupPath + "\DP_ZGI.txt", OpenMode.Input)
         Select Case Szuka
@@ -708,55 +708,55 @@ Public Class DP5_Wyniki
         Next
         Akty = 24
 
-        Dim test_str As String = Application.StartupPath & "\Obrazki"
+        Dim Obrazki As String = Application.StartupPath & "\Obrazki"
         ' Each Uklad picks one layout bitmap from Obrazki with its own placement record. A value
         ' outside 0 to 14 writes no picture.
         Select Case Uklad
             Case 0
                 kan.WriteLine("5,5.,20.0,38.5,14.")
-                kan.WriteLine(test_str & "\1cA.bmp")
+                kan.WriteLine(Obrazki & "\1cA.bmp")
             Case 1
                 kan.WriteLine("5,5.,20.0,70.7,14.")
-                kan.WriteLine(test_str & "\2cA.bmp")
+                kan.WriteLine(Obrazki & "\2cA.bmp")
             Case 2
                 kan.WriteLine("5,5.,20.0,103.2,14.")
-                kan.WriteLine(test_str & "\3cA.bmp")
+                kan.WriteLine(Obrazki & "\3cA.bmp")
             Case 3
                 kan.WriteLine("5,5.,20.0,135.0,14.")
-                kan.WriteLine(test_str & "\4cA.bmp")
+                kan.WriteLine(Obrazki & "\4cA.bmp")
             Case 4
                 kan.WriteLine("5,5.,20.0,165.0,14.")
-                kan.WriteLine(test_str & "\5cA.bmp")
+                kan.WriteLine(Obrazki & "\5cA.bmp")
             Case 5
                 kan.WriteLine("5,5.,20.0,71.0,14.5")
-                kan.WriteLine(test_str & "\2zA.bmp")
+                kan.WriteLine(Obrazki & "\2zA.bmp")
             Case 6
                 kan.WriteLine("5,5.,20.0,102.1,14.5")
-                kan.WriteLine(test_str & "\3zA.bmp")
+                kan.WriteLine(Obrazki & "\3zA.bmp")
             Case 7
                 kan.WriteLine("5,5.,20.0,135.9,15.")
-                kan.WriteLine(test_str & "\4z2A.bmp")
+                kan.WriteLine(Obrazki & "\4z2A.bmp")
             Case 8
                 kan.WriteLine("5,5.,20.0,165.0,15.5")
-                kan.WriteLine(test_str & "\5z1A.bmp")
+                kan.WriteLine(Obrazki & "\5z1A.bmp")
             Case 9
                 kan.WriteLine("5,5.,20.0,102.1,16.")
-                kan.WriteLine(test_str & "\3z1A.bmp")
+                kan.WriteLine(Obrazki & "\3z1A.bmp")
             Case 10
                 kan.WriteLine("5,5.,20.0,135.9,16.")
-                kan.WriteLine(test_str & "\4z1A.bmp")
+                kan.WriteLine(Obrazki & "\4z1A.bmp")
             Case 11
                 kan.WriteLine("5,5.,20.0,165.0,16.")
-                kan.WriteLine(test_str & "\5z2A.bmp")
+                kan.WriteLine(Obrazki & "\5z2A.bmp")
             Case 12
                 kan.WriteLine("5,5.,20.0,135.1,14.5")
-                kan.WriteLine(test_str & "\4zA.bmp")
+                kan.WriteLine(Obrazki & "\4zA.bmp")
             Case 13
                 kan.WriteLine("5,5.,20.0,165.9,14.5")
-                kan.WriteLine(test_str & "\5zA.bmp")
+                kan.WriteLine(Obrazki & "\5zA.bmp")
             Case 14
                 kan.WriteLine("5,5.,20.0,135.0,14.5")
-                kan.WriteLine(test_str & "\4z3A.bmp")
+                kan.WriteLine(Obrazki & "\4z3A.bmp")
         End Select
         ' The section picture record is always written; only the path after it depends on TypProf.
         kan.WriteLine("5,150.,37.0,19.1,26.5")
@@ -774,7 +774,7 @@ Public Class DP5_Wyniki
             Case 32
                 Ciag = "\S+.bmp"
         End Select
-        kan.WriteLine(test_str & Ciag)
+        kan.WriteLine(Obrazki & Ciag)
 
         ' Rep_danych leaves Akty at 80, so the Msgtxt(8) heading lands at 82.
         Rep_danych()
@@ -1113,7 +1113,7 @@ Public Class DP5_Wyniki
                     kan.WriteLine("3,135.," + NaszFor(Akty + 3.5, "##0.0") + ",1,1.7,3.5,1.,0.,0,0,0,400,5")
                     kan.WriteLine(Msgtxt(38))
                     Akty += 3.5 + 3.5
-                    RangeSP = Akty
+                    AktyZ = Akty
                 ' The cases cover Uklad 5 to 14. Each chooses which Zak entries to show, the
                 ' fourth number of the picture record (ds) and the lap bitmap name. Values are
                 ' Zak(k) * 1000 * L in the "###0" format, so Zak(1) = 0.1 and L = 6.000 give "Z =
@@ -1122,74 +1122,74 @@ Public Class DP5_Wyniki
                 Select Case Uklad
                     Case 5
                         ds = ",74"
-                        RangeS1 = "Zwz1"
-                        kan.WriteLine("3,135.," + NaszFor(RangeSP, "##0.0") + ",1,1.7,3.5,1.,0.,0,0,0,400,5")
+                        Rysunek = "Zwz1"
+                        kan.WriteLine("3,135.," + NaszFor(AktyZ, "##0.0") + ",1,1.7,3.5,1.,0.,0,0,0,400,5")
                         kan.WriteLine("Z = " + Format$(Zak(1) * 1000 * L, "###0") + " mm")
                     Case 6
                         ds = ",110"
-                        RangeS1 = "Zwz2"
-                        kan.WriteLine("3,135.," + NaszFor(RangeSP, "##0.0") + ",1,1.7,3.5,1.,0.,0,0,0,400,5")
+                        Rysunek = "Zwz2"
+                        kan.WriteLine("3,135.," + NaszFor(AktyZ, "##0.0") + ",1,1.7,3.5,1.,0.,0,0,0,400,5")
                         kan.WriteLine("Z1 = " + Format$(Zak(2) * 1000 * L, "###0") + " mm")
-                        RangeSP = RangeSP + 3.5
-                        kan.WriteLine("3,135.," + NaszFor(RangeSP, "##0.0") + ",1,1.7,3.5,1.,0.,0,0,0,400,5")
+                        AktyZ = AktyZ + 3.5
+                        kan.WriteLine("3,135.," + NaszFor(AktyZ, "##0.0") + ",1,1.7,3.5,1.,0.,0,0,0,400,5")
                         kan.WriteLine("Z2 = " + Format$(Zak(3) * 1000 * L, "###0") + " mm")
                     Case 7, 8
                         ds = ",126.9"
-                        RangeS1 = "Zwz4"
-                        kan.WriteLine("3,135.," + NaszFor(RangeSP, "##0.0") + ",1,1.7,3.5,1.,0.,0,0,0,400,5")
+                        Rysunek = "Zwz4"
+                        kan.WriteLine("3,135.," + NaszFor(AktyZ, "##0.0") + ",1,1.7,3.5,1.,0.,0,0,0,400,5")
                         kan.WriteLine("Z1 = " + Format$(Zak(8) * 1000 * L, "###0") + " mm")
-                        RangeSP = RangeSP + 3.5
-                        kan.WriteLine("3,135.," + NaszFor(RangeSP, "##0.0") + ",1,1.7,3.5,1.,0.,0,0,0,400,5")
+                        AktyZ = AktyZ + 3.5
+                        kan.WriteLine("3,135.," + NaszFor(AktyZ, "##0.0") + ",1,1.7,3.5,1.,0.,0,0,0,400,5")
                         kan.WriteLine("Z2 = " + Format$(Zak(9) * 1000 * L, "###0") + " mm")
-                        RangeSP = RangeSP + 3.5
-                        kan.WriteLine("3,135.," + NaszFor(RangeSP, "##0.0") + ",1,1.7,3.5,1.,0.,0,0,0,400,5")
+                        AktyZ = AktyZ + 3.5
+                        kan.WriteLine("3,135.," + NaszFor(AktyZ, "##0.0") + ",1,1.7,3.5,1.,0.,0,0,0,400,5")
                         kan.WriteLine("Z3 = " + Format$(Zak(10) * 1000 * L, "###0") + " mm")
-                        RangeSP = RangeSP + 3.5
-                        kan.WriteLine("3,135.," + NaszFor(RangeSP, "##0.0") + ",1,1.7,3.5,1.,0.,0,0,0,400,5")
+                        AktyZ = AktyZ + 3.5
+                        kan.WriteLine("3,135.," + NaszFor(AktyZ, "##0.0") + ",1,1.7,3.5,1.,0.,0,0,0,400,5")
                         kan.WriteLine("S = " + Format$(Zak(11) * 1000, "###0") + " mm")
-                        RangeSP = RangeSP + 3.5
-                        kan.WriteLine("3,135.," + NaszFor(RangeSP, "##0.0") + ",1,1.7,3.5,1.,0.,0,0,0,400,5")
+                        AktyZ = AktyZ + 3.5
+                        kan.WriteLine("3,135.," + NaszFor(AktyZ, "##0.0") + ",1,1.7,3.5,1.,0.,0,0,0,400,5")
                         kan.WriteLine("0.8L = " + Format$(800 * L, "###0") + " mm")
                     Case 9
                         ds = ",101"
-                        RangeS1 = "Zwz3"
-                        kan.WriteLine("3,135.," + NaszFor(RangeSP, "##0.0") + ",1,1.7,3.5,1.,0.,0,0,0,400,5")
+                        Rysunek = "Zwz3"
+                        kan.WriteLine("3,135.," + NaszFor(AktyZ, "##0.0") + ",1,1.7,3.5,1.,0.,0,0,0,400,5")
                         kan.WriteLine("Z1 = " + Format$(Zak(5) * 1000 * L, "###0") + " mm")
-                        RangeSP = RangeSP + 3.5
-                        kan.WriteLine("3,135.," + NaszFor(RangeSP, "##0.0") + ",1,1.7,3.5,1.,0.,0,0,0,400,5")
+                        AktyZ = AktyZ + 3.5
+                        kan.WriteLine("3,135.," + NaszFor(AktyZ, "##0.0") + ",1,1.7,3.5,1.,0.,0,0,0,400,5")
                         kan.WriteLine("Z2 = " + Format$(Zak(6) * 1000 * L, "###0") + " mm")
                     Case 10, 11
                         ds = ",106.9"
-                        RangeS1 = "Zwz6"
-                        kan.WriteLine("3,135.," + NaszFor(RangeSP, "##0.0") + ",1,1.7,3.5,1.,0.,0,0,0,400,5")
+                        Rysunek = "Zwz6"
+                        kan.WriteLine("3,135.," + NaszFor(AktyZ, "##0.0") + ",1,1.7,3.5,1.,0.,0,0,0,400,5")
                         kan.WriteLine("Z1 = " + Format$(Zak(5) * 1000 * L, "###0") + " mm")
-                        RangeSP = RangeSP + 3.5
-                        kan.WriteLine("3,135.," + NaszFor(RangeSP, "##0.0") + ",1,1.7,3.5,1.,0.,0,0,0,400,5")
+                        AktyZ = AktyZ + 3.5
+                        kan.WriteLine("3,135.," + NaszFor(AktyZ, "##0.0") + ",1,1.7,3.5,1.,0.,0,0,0,400,5")
                         kan.WriteLine("Z2 = " + Format$(Zak(6) * 1000 * L, "###0") + " mm")
-                        RangeSP = RangeSP + 3.5
-                        kan.WriteLine("3,135.," + NaszFor(RangeSP, "##0.0") + ",1,1.7,3.5,1.,0.,0,0,0,400,5")
+                        AktyZ = AktyZ + 3.5
+                        kan.WriteLine("3,135.," + NaszFor(AktyZ, "##0.0") + ",1,1.7,3.5,1.,0.,0,0,0,400,5")
                         kan.WriteLine("Z3 = " + Format$(Zak(7) * 1000 * L, "###0") + " mm")
                     Case 12, 13
                         ds = ",106.9"
-                        RangeS1 = "Zwz5"
-                        kan.WriteLine("3,135.," + NaszFor(RangeSP, "##0.0") + ",1,1.7,3.5,1.,0.,0,0,0,400,5")
+                        Rysunek = "Zwz5"
+                        kan.WriteLine("3,135.," + NaszFor(AktyZ, "##0.0") + ",1,1.7,3.5,1.,0.,0,0,0,400,5")
                         kan.WriteLine("Z1 = " + Format$(Zak(2) * 1000 * L, "###0") + " mm")
-                        RangeSP = RangeSP + 3.5
-                        kan.WriteLine("3,135.," + NaszFor(RangeSP, "##0.0") + ",1,1.7,3.5,1.,0.,0,0,0,400,5")
+                        AktyZ = AktyZ + 3.5
+                        kan.WriteLine("3,135.," + NaszFor(AktyZ, "##0.0") + ",1,1.7,3.5,1.,0.,0,0,0,400,5")
                         kan.WriteLine("Z2 = " + Format$(Zak(3) * 1000 * L, "###0") + " mm")
-                        RangeSP = RangeSP + 3.5
-                        kan.WriteLine("3,135.," + NaszFor(RangeSP, "##0.0") + ",1,1.7,3.5,1.,0.,0,0,0,400,5")
+                        AktyZ = AktyZ + 3.5
+                        kan.WriteLine("3,135.," + NaszFor(AktyZ, "##0.0") + ",1,1.7,3.5,1.,0.,0,0,0,400,5")
                         kan.WriteLine("Z3 = " + Format$(Zak(4) * 1000 * L, "###0") + " mm")
                     Case 14
                         ds = ",104.5"
-                        RangeS1 = "Zwz7"
-                        kan.WriteLine("3,135.," + NaszFor(RangeSP, "##0.0") + ",1,1.7,3.5,1.,0.,0,0,0,400,5")
+                        Rysunek = "Zwz7"
+                        kan.WriteLine("3,135.," + NaszFor(AktyZ, "##0.0") + ",1,1.7,3.5,1.,0.,0,0,0,400,5")
                         kan.WriteLine("Z = " + Format$(Zak(4) * 1000 * L, "###0") + " mm")
                 End Select
                 ' The lap picture goes at the Akty where the Z lines began, not below them. Akty
                 ' then moves down 18.
                 kan.WriteLine("5,1.," + NaszFor(Akty, "##0.0") + ds + ",17.8")
-                kan.WriteLine(Application.StartupPath & "\Obrazki\" + RangeS1 + ".bmp")
+                kan.WriteLine(Application.StartupPath & "\Obrazki\" + Rysunek + ".bmp")
                 Akty += 18
                 End If
             End If

@@ -83,15 +83,15 @@ Module DP6_Module
     ''' separator of the current locale.
     ''' </summary>
     Function CzytajSng(ByVal Txt) As Single 'konwersja tekstu na zmiennoprzecinkowe
-        Dim i, wynik, Dl As Integer
+        Dim i, Kropka, Dl As Integer
         Dim Separ As String
         ' Formatting 1.2 yields "1.2" or "1,2", so the second character reveals the current
         ' locale's decimal separator.
         Separ = Format(1.2, "#.#")
         If Mid(Separ, 2, 1) = "." Then
-            wynik = 0
+            Kropka = 0
         Else
-            wynik = 1
+            Kropka = 1
         End If
         ' Empty text returns 0 without any conversion.
         If Txt = "" Or Separ = " " Then
@@ -104,7 +104,7 @@ Module DP6_Module
         ' locale "2.5" becomes "2,5" and converts to 2.5; only the local copy of Txt changes, and
         ' text that is still not numeric makes CSng throw.
         For i = 1 To Dl
-            Select Case wynik
+            Select Case Kropka
                 Case 0 'separatorem przecinek
                     If Mid(Txt, i, 1) = "," Then Mid(Txt, i, 1) = "."
 
@@ -259,7 +259,7 @@ Module DP6_Module
     ''' </summary>
     Sub Zapisz_dlaMG(ByVal Trybzapisu As Integer) 'zapisuje dane dla programów MG*.bas
         Dim w_Welna As Integer
-        Dim Wpromiania As Single = 0
+        Dim Zero As Single = 0
 
         FileOpen(1, Application.StartupPath & "\JALLETOR_Zg.cfg", OpenMode.Output)
         Print(1, TypProf, "TypPr" & vbCrLf)
@@ -305,11 +305,11 @@ Module DP6_Module
                 End If
 
             Case 3 'MG5PolaczenieZestaw.bas
-                ' Wpromiania stays 0, so W, QdN, N and qL200 are all saved as 0.000.
-                Print(1, NaszFor(Wpromiania, "##0.000"), "W" & vbCrLf)
+                ' Zero stays 0, so W, QdN, N and qL200 are all saved as 0.000.
+                Print(1, NaszFor(Zero, "##0.000"), "W" & vbCrLf)
                 Print(1, NaszFor(Qd, "##0.000"), "Qd" & vbCrLf)
-                Print(1, NaszFor(Wpromiania, "##0.000"), NaszFor(Wpromiania, "##0.000"), "QdN_N" & vbCrLf)
-                Print(1, NaszFor(Wpromiania, "##0.000"), "qL200" & vbCrLf)
+                Print(1, NaszFor(Zero, "##0.000"), NaszFor(Zero, "##0.000"), "QdN_N" & vbCrLf)
+                Print(1, NaszFor(Zero, "##0.000"), "qL200" & vbCrLf)
                 Print(1, Szuka, "Tryb_szukania" & vbCrLf)
                 Print(1, Wybr_platew, Wybr_t, "Nry_wybr_pl_i_t_od_zera" & vbCrLf)
                 Print(1, "3.1      C100_grawitacja" & vbCrLf)

@@ -197,7 +197,7 @@ Nieliczba:
         ' The first LineInput drops the rest of the language line and the loop skips three more,
         ' so L is the next value read.
         tekst = LineInput(2)
-        For indead = 1 To 3
+        For i = 1 To 3
             tekst = LineInput(2)
         Next
 
