@@ -71,9 +71,7 @@ Jump:
     ''' the file reads the same in any culture.
     ''' </summary>
     Public Function NaszFor(ByVal liczba As Single, ByVal a As String) As String
-        Dim B As String
-        B = Format(liczba, a)
-        NaszFor = Replace(B, ",", ".")
+        NaszFor = Replace(Format(liczba, a), ",", ".")
     End Function
 
     ''' <summary>

@@ -66,9 +66,8 @@ Public Class DP5_Wyniki
     ''' Whether the wool block really appears is decided later in Zapis_JALLETOR_dlaW98 by PLYKon.txt.
     ''' </summary>
     Private Sub tbWelna_Click(ByVal sender As System.Object, ByVal e As EventArgs) Handles tbWelna.Click
-        Dim ZolzPP As Integer
         ToolStrip1.Capture = False
-        ZolzPP = Shell(Chr(34) + IO.Path.Combine(Application.StartupPath, "PLYTAR2.exe") + Chr(34), AppWinStyle.NormalFocus, True)
+        Shell(Chr(34) + IO.Path.Combine(Application.StartupPath, "PLYTAR2.exe") + Chr(34), AppWinStyle.NormalFocus, True)
         Oblicz_Weln = True
         Oblicz_PIR = False
         Jeszcze_raz()
@@ -90,14 +89,13 @@ Public Class DP5_Wyniki
         Print(2, TypProf & ", " & Wybr_platew & ", " & Wybr_t & vbNewLine)
         Print(2, " " & vbNewLine)
         FileClose(2)
-        Dim ZolzPP As Integer
 
         ' Without a timeout, Shell waits until DraroFen.exe exits, so the read below happens only
         ' after the program is done. The path is joined with the system's separator, and passes no
         ' argument, so that the program starts and runs from, and writes its files into, this
         ' application folder.
         ToolStrip1.Capture = False
-        ZolzPP = Shell(Chr(34) + IO.Path.Combine(Application.StartupPath, "DraroFen.exe") + Chr(34), AppWinStyle.NormalFocus, True)
+        Shell(Chr(34) + IO.Path.Combine(Application.StartupPath, "DraroFen.exe") + Chr(34), AppWinStyle.NormalFocus, True)
 
         FileOpen(2, Application.StartupPath + "\PLYKon.txt", OpenMode.Input)
         Input(2, Flaga)
@@ -145,8 +143,6 @@ Public Class DP5_Wyniki
     ''' runs W98_prt.exe once more with mode 3 in W_KK.txt.
     ''' </summary>
     Private Sub DP5_Wyniki_Load(ByVal sender As System.Object, ByVal e As EventArgs) Handles MyBase.Load
-        Dim repName As String = ""
-        Dim RetCode As Integer
         ' The scroll range comes from the control sizes. With the designer sizes (toolbar 45,
         ' PictureBox2 1400, PictureBox1 475), Minimum is -45 and Maximum is 925.
         ' VScrollBar1_ValueChanged turns these into PictureBox2.Top values of 45 and -925. The bar
@@ -173,7 +169,7 @@ Public Class DP5_Wyniki
 
         ' With Wait True and a 10000 ms timeout, Shell returns 0 if the program ended in time and
         ' its process ID otherwise. The next line opens $a2.emf in either case.
-        RetCode = Shell(Chr(34) & Application.StartupPath & "\W98_prt.exe" & Chr(34) & " " & Chr(34) & Application.StartupPath & "\W_KK.txt" & Chr(34), vbHide, True, 10000)
+        Shell(Chr(34) & Application.StartupPath & "\W98_prt.exe" & Chr(34) & " " & Chr(34) & Application.StartupPath & "\W_KK.txt" & Chr(34), vbHide, True, 10000)
 
         ' $a2.emf must exist at this point, or the FileStream constructor throws
         ' FileNotFoundException.
@@ -278,7 +274,7 @@ Public Class DP5_Wyniki
         Print(1, Application.StartupPath + "\JALLETOR1.wyd" & vbNewLine)
         FileClose(1)
 
-        RetCode = Shell(Chr(34) & Application.StartupPath & "\W98_prt.exe" & Chr(34) & " " & Chr(34) & Application.StartupPath & "\W_KK.txt" & Chr(34), vbHide, True, 10000)
+        Shell(Chr(34) & Application.StartupPath & "\W98_prt.exe" & Chr(34) & " " & Chr(34) & Application.StartupPath & "\W_KK.txt" & Chr(34), vbHide, True, 10000)
     End Sub
     ''' <summary>
     ''' Appends the PIR block from PIR.cfg, read in the fixed order Teznik1, Sztyw_ta1, Stal1,
@@ -286,7 +282,7 @@ Public Class DP5_Wyniki
     ''' 1, so the next block starts 9.6 lower.
     ''' </summary>
     Private Sub Dopisanie_PIR()
-        Dim i, Teznik1, Stal1 As Integer
+        Dim Teznik1, Stal1 As Integer
         Dim Sztyw_ta1, S1 As Single
         Dim Czesc_PIR As String = " "
         FileOpen(2, Application.StartupPath + "\PIR.cfg", OpenMode.Input)
@@ -470,8 +466,7 @@ Public Class DP5_Wyniki
         ' runs.
         Zapisz_cfg()
         Zapisz_dlaMG(1)
-        Dim test As Integer
-        test = Shell(Chr(34) & Application.StartupPath & "\ZETGDPP.exe" & Chr(34) & Chr(32) & Chr(34) & "KK" & Chr(34), vbHide, True)
+        Shell(Chr(34) & Application.StartupPath & "\ZETGDPP.exe" & Chr(34) & Chr(32) & Chr(34) & "KK" & Chr(34), vbHide, True)
         Beep()
         FileOpen(1, Application.StartupPath + "\DP_ZGI.txt", OpenMode.Input)
         Input(1, liczbaMG)
@@ -487,7 +482,7 @@ Public Class DP5_Wyniki
         Print(1, Application.StartupPath + "\JALLETOR.wyd" & vbNewLine)
         Print(1, Application.StartupPath + "\JALLETOR1.wyd" & vbNewLine)
         FileClose(1)
-        test = Shell(Chr(34) & Application.StartupPath & "\W98_prt.exe" & Chr(34) & " " & Chr(34) & Application.StartupPath & "\W_KK.txt" & Chr(34), vbHide, True, 10000)
+        Shell(Chr(34) & Application.StartupPath & "\W98_prt.exe" & Chr(34) & " " & Chr(34) & Application.StartupPath & "\W_KK.txt" & Chr(34), vbHide, True, 10000)
         fs = New System.IO.FileStream(Application.StartupPath + "\$a2.emf", IO.FileMode.Open, IO.FileAccess.Read)
         PictureBox2.Image = Image.FromStream(fs)
         fs.Close()
@@ -497,7 +492,7 @@ Public Class DP5_Wyniki
         Print(1, Application.StartupPath + "\JALLETOR.wyd" & vbNewLine)
         Print(1, Application.StartupPath + "\JALLETOR1.wyd" & vbNewLine)
         FileClose(1)
-        test = Shell(Chr(34) & Application.StartupPath & "\W98_prt.exe" & Chr(34) & " " & Chr(34) & Application.StartupPath & "\W_KK.txt" & Chr(34), vbHide, True, 10000)
+        Shell(Chr(34) & Application.StartupPath & "\W98_prt.exe" & Chr(34) & " " & Chr(34) & Application.StartupPath & "\W_KK.txt" & Chr(34), vbHide, True, 10000)
 
     End Sub
     ''' <summary>
@@ -577,7 +572,6 @@ Public Class DP5_Wyniki
     ''' then sets Akty to 80 as an absolute value, whatever it was before.
     ''' </summary>
     Private Sub Rep_danych()
-        Dim TextOdp As String = ""
         kan.WriteLine("3,5.,46.9,1,3.0,5.5,1.,0.,0,0,0,700,5")
         kan.WriteLine("L = " + Format$(L, "##0.000") + " m")
         kan.WriteLine("3,60.,46.9,1,1.7,3.5,1.,0.,0,0,0,400,5")
@@ -592,14 +586,12 @@ Public Class DP5_Wyniki
         kan.WriteLine(Msgtxt(4) + " Q")
         IndexL("d")
         kan.WriteLine("3,,@-1,1,1.7,3.5,1.,0.,0,0,0,400,5")
-        TextOdp = " = " + Format$(Qd, "##0.000") + " kN/m"
-        kan.WriteLine(TextOdp)
+        kan.WriteLine(" = " + Format$(Qd, "##0.000") + " kN/m")
         kan.WriteLine("3,5.,61.0,1,1.7,3.5,1.,0.,0,0,0,400,5")
         kan.WriteLine(Msgtxt(5) + " Q")
         IndexL("dN")
         kan.WriteLine("3,,@-1,1,1.7,3.5,1.,0.,0,0,0,400,5")
-        TextOdp = " = " + Format$(QdN, "##0.000") + " kN/m"
-        kan.WriteLine(TextOdp)
+        kan.WriteLine(" = " + Format$(QdN, "##0.000") + " kN/m")
         kan.WriteLine("3,,,1,1.7,3.5,1.,0.,0,0,0,400,5")
         kan.WriteLine("   N = " + Format$(N, "##0.000") + " kN")
         kan.WriteLine("3,5.,65.7,1,1.7,3.5,1.,0.,0,0,0,400,5")
@@ -618,7 +610,6 @@ Public Class DP5_Wyniki
     ''' the helper methods.
     ''' </summary>
     Private Sub Zapis_JALLETOR_dlaW98()
-        Dim Range1, Range2 As Single
         Dim AktyZ, deltas, tplus As Single
         Dim Ciag, Rysunek, X, ds As String
         Dim i As Integer = 0
@@ -702,8 +693,7 @@ Public Class DP5_Wyniki
                 j = j + 1
             End If
         Next
-        Dim liczba As Integer = j
-        For i = 1 To liczba
+        For i = 1 To j
             Msgtxt(i) = lines(i - 1)
         Next
         Akty = 24
@@ -1194,8 +1184,6 @@ Public Class DP5_Wyniki
                 End If
             End If
         End If
-        Range1 = Akty
-        Range2 = 24
         ' Additions go in the order sheet, wool, PIR, each continuing from the Akty left by the
         ' one before.
         If Oblicz_Tar = True Then Dopisanie_Tar()
@@ -1227,16 +1215,14 @@ Public Class DP5_Wyniki
         Print(1, Application.StartupPath + "\JALLETOR.wyd" & vbNewLine)
         Print(1, Application.StartupPath + "\JALLETOR1.wyd" & vbNewLine)
         FileClose(1)
-        Dim test As Integer
-        test = Shell(Chr(34) & Application.StartupPath & "\W98_prt.exe" & Chr(34) & " " & Chr(34) & Application.StartupPath & "\W_KK.txt" & Chr(34), vbHide, True, 10000)
+        Shell(Chr(34) & Application.StartupPath & "\W98_prt.exe" & Chr(34) & " " & Chr(34) & Application.StartupPath & "\W_KK.txt" & Chr(34), vbHide, True, 10000)
 
         FileOpen(1, Application.StartupPath + "\W_KK.txt", OpenMode.Output)
         Print(1, "3, 0.85, 0.4, 0.9" & vbNewLine)
         Print(1, Application.StartupPath + "\JALLETOR.wyd" & vbNewLine)
         Print(1, Application.StartupPath + "\JALLETOR1.wyd" & vbNewLine)
         FileClose(1)
-        Dim test2 As Integer
-        test2 = Shell(Chr(34) & Application.StartupPath & "\W98_prt.exe" & Chr(34) & " " & Chr(34) & Application.StartupPath & "\W_KK.txt" & Chr(34), vbHide, True, 10000)
+        Shell(Chr(34) & Application.StartupPath & "\W98_prt.exe" & Chr(34) & " " & Chr(34) & Application.StartupPath & "\W_KK.txt" & Chr(34), vbHide, True, 10000)
     End Sub
 
     ''' <summary>
@@ -1248,15 +1234,13 @@ Public Class DP5_Wyniki
         Print(1, Application.StartupPath + "\JALLETOR.wyd" & vbNewLine)
         Print(1, Application.StartupPath + "\JALLETOR1.wyd" & vbNewLine)
         FileClose(1)
-        Dim test As Integer
-        test = Shell(Chr(34) & Application.StartupPath & "\W98_prt.exe" & Chr(34) & " " & Chr(34) & Application.StartupPath & "\W_KK.txt" & Chr(34), vbHide, True, 10000)
+        Shell(Chr(34) & Application.StartupPath & "\W98_prt.exe" & Chr(34) & " " & Chr(34) & Application.StartupPath & "\W_KK.txt" & Chr(34), vbHide, True, 10000)
         FileOpen(1, Application.StartupPath + "\W_KK.txt", OpenMode.Output)
         Print(1, "3, 0.85, 0.4, 0.9" & vbNewLine)
         Print(1, Application.StartupPath + "\JALLETOR.wyd" & vbNewLine)
         Print(1, Application.StartupPath + "\JALLETOR1.wyd" & vbNewLine)
         FileClose(1)
-        Dim test2 As Integer
-        test2 = Shell(Chr(34) & Application.StartupPath & "\W98_prt.exe" & Chr(34) & " " & Chr(34) & Application.StartupPath & "\W_KK.txt" & Chr(34), vbHide, True, 10000)
+        Shell(Chr(34) & Application.StartupPath & "\W98_prt.exe" & Chr(34) & " " & Chr(34) & Application.StartupPath & "\W_KK.txt" & Chr(34), vbHide, True, 10000)
     End Sub
 
     ''' <summary>
@@ -1281,8 +1265,7 @@ Public Class DP5_Wyniki
         Print(1, Application.StartupPath + "\JALLETOR.wyd" & vbNewLine)
         Print(1, Application.StartupPath + "\JALLETOR1.wyd" & vbNewLine)
         FileClose(1)
-        Dim test As Integer
-        test = Shell(Chr(34) & Application.StartupPath & "\W98_prt.exe" & Chr(34) & " " & Chr(34) & Application.StartupPath & "\W_KK.txt" & Chr(34), vbHide, True, 10000)
+        Shell(Chr(34) & Application.StartupPath & "\W98_prt.exe" & Chr(34) & " " & Chr(34) & Application.StartupPath & "\W_KK.txt" & Chr(34), vbHide, True, 10000)
         fs = New System.IO.FileStream(Application.StartupPath + "\$a2.emf", IO.FileMode.Open, IO.FileAccess.Read)
         PictureBox2.Image = Image.FromStream(fs)
         fs.Close()
@@ -1291,8 +1274,7 @@ Public Class DP5_Wyniki
         Print(1, Application.StartupPath + "\JALLETOR.wyd" & vbNewLine)
         Print(1, Application.StartupPath + "\JALLETOR1.wyd" & vbNewLine)
         FileClose(1)
-        Dim test2 As Integer
-        test2 = Shell(Chr(34) & Application.StartupPath & "\W98_prt.exe" & Chr(34) & " " & Chr(34) & Application.StartupPath & "\W_KK.txt" & Chr(34), vbHide, True, 10000)
+        Shell(Chr(34) & Application.StartupPath & "\W98_prt.exe" & Chr(34) & " " & Chr(34) & Application.StartupPath & "\W_KK.txt" & Chr(34), vbHide, True, 10000)
 
     End Sub
 
@@ -1317,16 +1299,14 @@ Public Class DP5_Wyniki
     ''' Only the second run uses mode 2, and W_KK.txt is left at mode 2 afterwards.
     ''' </summary>
     Private Sub tbEMF_Click(ByVal sender As System.Object, ByVal e As EventArgs) Handles tbEMF.Click
-        Dim test As Integer
-        test = Shell(Chr(34) + Application.StartupPath + "\W98_prt.exe" + Chr(34) + "  " + Chr(34) + Application.StartupPath + "\W_KK.txt" + Chr(34), vbHide, True, 10000)
+        Shell(Chr(34) + Application.StartupPath + "\W98_prt.exe" + Chr(34) + "  " + Chr(34) + Application.StartupPath + "\W_KK.txt" + Chr(34), vbHide, True, 10000)
 
         FileOpen(1, Application.StartupPath + "\W_KK.txt", OpenMode.Output)
         Print(1, "2, 0.85, 0.4, 0.9" & vbNewLine)
         Print(1, Application.StartupPath + "\JALLETOR.wyd" & vbNewLine)
         Print(1, Application.StartupPath + "\JALLETOR1.wyd" & vbNewLine)
         FileClose(1)
-        Dim test2 As Integer
-        test2 = Shell(Chr(34) + Application.StartupPath + "\W98_prt.exe" + Chr(34) + "  " + Chr(34) + Application.StartupPath + "\W_KK.txt" + Chr(34), vbHide, True, 10000)
+        Shell(Chr(34) + Application.StartupPath + "\W98_prt.exe" + Chr(34) + "  " + Chr(34) + Application.StartupPath + "\W_KK.txt" + Chr(34), vbHide, True, 10000)
     End Sub
 
 End Class

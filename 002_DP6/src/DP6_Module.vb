@@ -83,7 +83,7 @@ Module DP6_Module
     ''' separator of the current locale.
     ''' </summary>
     Function CzytajSng(ByVal Txt) As Single 'konwersja tekstu na zmiennoprzecinkowe
-        Dim i, Kropka, Dl As Integer
+        Dim i, Kropka As Integer
         Dim Separ As String
         ' Formatting 1.2 yields "1.2" or "1,2", so the second character reveals the current
         ' locale's decimal separator.
@@ -99,11 +99,10 @@ Module DP6_Module
             Exit Function
         End If
 
-        Dl = Len(Txt)
         ' Every separator of the other kind is swapped for the locale's own, so under a comma
         ' locale "2.5" becomes "2,5" and converts to 2.5; only the local copy of Txt changes, and
         ' text that is still not numeric makes CSng throw.
-        For i = 1 To Dl
+        For i = 1 To Len(Txt)
             Select Case Kropka
                 Case 0 'separatorem przecinek
                     If Mid(Txt, i, 1) = "," Then Mid(Txt, i, 1) = "."
@@ -121,8 +120,6 @@ Module DP6_Module
     ''' saved as UTF-16.
     ''' </summary>
     Sub Glowka()
-        Dim linia As String = ""
-
         For i = 1 To 2
             If i = 1 Then
                 kan = New IO.StreamWriter(Application.StartupPath & "\JALLETOR1.wyd", False, System.Text.Encoding.Unicode)
@@ -180,9 +177,7 @@ Module DP6_Module
     ''' "12.500". The patterns used here have no grouping comma, so no other comma can appear.
     ''' </summary>
     Function NaszFor(ByVal liczba, ByRef ASt) As String
-        Dim tekst As String
-        tekst = Format(liczba, ASt)
-        NaszFor = Replace(tekst, ",", ".")
+        NaszFor = Replace(Format(liczba, ASt), ",", ".")
     End Function
     ''' <summary>
     ''' Advances the shared Akty by 4 and writes footer records around that value, with Msgtxt(1) as
@@ -208,8 +203,6 @@ Module DP6_Module
     ''' accepts under any locale.
     ''' </summary>
     Sub Zapisz_cfg()
-        Dim linia As String = ""
-
         FileOpen(1, Application.StartupPath & "\JALLETOR.cfg", OpenMode.Output)
         Print(1, Jezyk, "Jezyk" & vbCrLf)
         Print(1, TypProf, "TypProf" & vbCrLf)

@@ -121,7 +121,7 @@ Public Class DP6_Wybplatwio
         DP6_Module.Userteznik = 0
         ' Only the upper bound is clamped. For example, a stored Wybr_platew of 25 with TypProf 11
         ' (19 items) becomes 18, "Z400x85/75".
-        If DP6_Module.Wybr_platew > cmbPlatwie.Items.Count - 1 Then DP6_Module.Wybr_platew = CInt(cmbPlatwie.Items.Count) - 1
+        If DP6_Module.Wybr_platew > cmbPlatwie.Items.Count - 1 Then DP6_Module.Wybr_platew = cmbPlatwie.Items.Count - 1
         ' The text is taken from the list itself, so it matches an item exactly. Setting it runs
         ' the profile-change handler, which takes the thickness index from the list as it stands,
         ' so the stored index is put back for Pokaz_tJALLETOR to restore.

@@ -330,22 +330,18 @@ Public Class DP7_Dane
         If N < 5 Or N > 10 Then
             Select Case Jezyk
                 Case 0
-                    Dim s As String = "Siła N poza dopuszczalnym zakresem 5.0 ..10.0 kN"
-                    MessageBox.Show(s, "Uwaga!", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show("Siła N poza dopuszczalnym zakresem 5.0 ..10.0 kN", "Uwaga!", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
                 Case 1
-                    Dim s As String = "Longitudinal force N out of admisible scope of 5.0 ..10.0 kN"
-                    MessageBox.Show(s, "Attention!", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show("Longitudinal force N out of admisible scope of 5.0 ..10.0 kN", "Attention!", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
 
                 Case 2
-                    Dim s As String = "Сила N перекрачивает допускаемый предел 5.0 ..10.0 kN"
-                    MessageBox.Show(s, "Внимание!", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show("Сила N перекрачивает допускаемый предел 5.0 ..10.0 kN", "Внимание!", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
 
                 Case 3
-                    Dim s As String = "Longitudinal force N out of admisible scope of 5.0 ..10.0 kN"
-                    MessageBox.Show(s, "Attention!", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show("Longitudinal force N out of admisible scope of 5.0 ..10.0 kN", "Attention!", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
             End Select
             Kontynuacja = False
@@ -863,12 +859,6 @@ n1:
     ''' the results dialog when at least one purlin is found.
     ''' </summary>
     Private Sub btnSzukaj2_Click(sender As Object, e As EventArgs) Handles btnSzukaj2.Click
-        Dim s1 As Integer
-        Dim Wynzob As Integer
-
-
-        s1 = 0
-
         Szuka = 2
         Kontynuacja = True
         Czytaj_ekr()
@@ -890,11 +880,11 @@ n1:
         ' The settings are written before the external program runs, so it sees the current screen
         ' values.
         Call Zapisz_cfg()
-        Call Zapisz_dlaMG(s1)
+        Call Zapisz_dlaMG(0)
 
         ' Shell with Wait True blocks this form, with the window hidden, until ZETGDPP.exe exits.
         ' Only after that is DP_ZGI.txt read.
-        Wynzob = Shell("""" & Application.StartupPath & "\ZETGDPP.exe"" ""KK""", vbHide, True)
+        Shell("""" & Application.StartupPath & "\ZETGDPP.exe"" ""KK""", vbHide, True)
         Beep()
 
         FileOpen(1, Application.StartupPath & "\DP_ZGI.txt", OpenMode.Input)
@@ -918,12 +908,6 @@ n1:
     ''' Szuka.
     ''' </summary>
     Private Sub btnSzukaj1_Click(sender As Object, e As EventArgs) Handles btnSzukaj1.Click
-        Dim s1 As Integer
-        Dim Wynzob As Integer
-
-
-        s1 = 0
-
         Szuka = 1
         Kontynuacja = True
         Czytaj_ekr()
@@ -946,7 +930,7 @@ n1:
         Call Zapisz_cfg()
         Call Zapisz_dlaMG(0)
 
-        Wynzob = Shell("""" & Application.StartupPath & "\ZETGDPP.exe"" ""KK""", vbHide, True)
+        Shell("""" & Application.StartupPath & "\ZETGDPP.exe"" ""KK""", vbHide, True)
         Beep()
 
         FileOpen(1, Application.StartupPath & "\DP_ZGI.txt", OpenMode.Input)
@@ -966,11 +950,6 @@ n1:
     ''' the screen is read depends on the value it holds when that dialog closes.
     ''' </summary>
     Private Sub btnWybrana_Click(sender As Object, e As EventArgs) Handles btnWybrana.Click
-        Dim s1 As Integer
-        Dim Wynzob As Integer
-
-        s1 = 0
-
         Szuka = 3
 
         DP6_Wybplatwio.ShowDialog()
@@ -985,7 +964,7 @@ n1:
         Call Zapisz_cfg()
         Call Zapisz_dlaMG(0)
 
-        Wynzob = Shell("""" & Application.StartupPath & "\ZETGDPP.exe"" ""KK""", vbHide, True)
+        Shell("""" & Application.StartupPath & "\ZETGDPP.exe"" ""KK""", vbHide, True)
         Beep()
 
         FileOpen(1, Application.StartupPath & "\DP_ZGI.txt", OpenMode.Input)

@@ -35,7 +35,6 @@ Public Class Welna
         ' Konwertuje STRING na SINGLE, odporna na bledny przecinek ...
 
         Dim Rozd As Integer
-        Dim Dl As Integer
         ' Rozd:=1 -> separator jest przecinkiem
         ' Rozd:=0 -> separator jest kropką
 
@@ -48,22 +47,19 @@ Public Class Welna
 
         ' Formatting 1.2 with "#.#" reveals the current culture's separator: "1.2" sets Rozd to 0,
         ' "1,2" sets Rozd to 1.
-        Liczba = CStr(Format(1.2, "#.#"))
+        Liczba = Format(1.2, "#.#")
         If Mid(Liczba, 2, 1) = "." Then Rozd = 0 Else Rozd = 1
 
         If Txt = "" Or Liczba = " " Then
-            Dim Kom2 As String
-            Kom2 = "Puste pole - Przyjęto wartość ZERO"
-            MsgBox(Kom2, vbExclamation Or vbOKOnly, "UWAGA")
-            CzytajSng = CInt(0)
+            MsgBox("Puste pole - Przyjęto wartość ZERO", vbExclamation Or vbOKOnly, "UWAGA")
+            CzytajSng = 0
             Exit Function
         End If
 
         ' z przecinka zrobi kropke i na odwrot
-        Dl = Len(Txt)
         ' Each separator is swapped to the culture's one so CSng accepts it, e.g. "0,50" becomes
         ' "0.50" under a dot culture and reads as 0.5.
-        For n = 1 To Dl
+        For n = 1 To Len(Txt)
             Select Case Rozd
                 Case 0  ' separator dziesiętny jest kropka to przerabiamy na kropke
                     If Mid(Txt, n, 1) = "," Then
@@ -81,7 +77,7 @@ Public Class Welna
 ' the second time with the error number appended.
 Nieliczba:
         MsgBox(Kom, vbExclamation Or vbOKOnly, "UWAGA!")
-        CzytajSng = CInt(0)
+        CzytajSng = 0
         MsgBox(Kom & " " & Format(Err.Number, ""), vbExclamation Or vbOKOnly, "UWAGA!")
 
     End Function
@@ -91,10 +87,7 @@ Nieliczba:
     ''' even where Format yields "1144,9".
     ''' </summary>
     Private Function NaszFor(ByRef liczba As Single, ByVal arob As String)
-        Dim Txt As String
-
-        Txt = Format(liczba, arob)
-        NaszFor = Replace(Txt, ",", ".")
+        NaszFor = Replace(Format(liczba, arob), ",", ".")
 
     End Function
 
