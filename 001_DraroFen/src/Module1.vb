@@ -80,11 +80,11 @@ Jump:
     ''' </summary>
     Public Sub Zapisz_cfg()
         FileOpen(1, Application.StartupPath + "\PIR.cfg", OpenMode.Output)
-        Print(1, CStr(IndexGr) + ", " + NaszFor(twewn, "#0.00") + Chr(13) + Chr(10))
-        Print(1, CStr(IndexNaz) + ", " + Nazwa_Plyty + Chr(13) + Chr(10))
-        Print(1, NaszFor(Si, "####0.0") + ", Sztyw_tarczowa" + Chr(13) + Chr(10))
-        Print(1, NaszFor(splat, "##0.000") + ", Rozstaw" + Chr(13) + Chr(10))
-        Print(1, NaszFor(C_D, "#######0.000000000") + ",C_D" + Chr(13) + Chr(10))
+        Print(1, CStr(IndexGr) + ", " + NaszFor(twewn, "#0.00") + vbCrLf)
+        Print(1, CStr(IndexNaz) + ", " + Nazwa_Plyty + vbCrLf)
+        Print(1, NaszFor(Si, "####0.0") + ", Sztyw_tarczowa" + vbCrLf)
+        Print(1, NaszFor(splat, "##0.000") + ", Rozstaw" + vbCrLf)
+        Print(1, NaszFor(C_D, "#######0.000000000") + ",C_D" + vbCrLf)
         FileClose(1)
     End Sub
 

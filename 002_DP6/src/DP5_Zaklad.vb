@@ -334,16 +334,16 @@ Public Class DP5_Zaklad
         If Kontynuacja = True Then
             ' Zapis danych na dysk (L)
             FileOpen(2, Application.StartupPath + "\Z_Zakl.dan", OpenMode.Output)
-            Print(2, NaszFor(Zak(1), "#0.000") + Chr(13) + Chr(10))
-            Print(2, NaszFor(Zak(2), "#0.000") + "  " + NaszFor(Zak(3), "#0.000") + "  " + NaszFor(Zak(4), "#0.000") + Chr(13) + Chr(10))
-            Print(2, NaszFor(Zak(5), "#0.000") + "  " + NaszFor(Zak(6), "#0.000") + "  " + NaszFor(Zak(7), "#0.000") + Chr(13) + Chr(10))
-            Print(2, NaszFor(Zak(8), "#0.000") + "  " + NaszFor(Zak(9), "#0.000") + "  " + NaszFor(Zak(10), "#0.000") + "  " + NaszFor(Zak(11), "#0.000") + Chr(13) + Chr(10))
+            Print(2, NaszFor(Zak(1), "#0.000") + vbCrLf)
+            Print(2, NaszFor(Zak(2), "#0.000") + "  " + NaszFor(Zak(3), "#0.000") + "  " + NaszFor(Zak(4), "#0.000") + vbCrLf)
+            Print(2, NaszFor(Zak(5), "#0.000") + "  " + NaszFor(Zak(6), "#0.000") + "  " + NaszFor(Zak(7), "#0.000") + vbCrLf)
+            Print(2, NaszFor(Zak(8), "#0.000") + "  " + NaszFor(Zak(9), "#0.000") + "  " + NaszFor(Zak(10), "#0.000") + "  " + NaszFor(Zak(11), "#0.000") + vbCrLf)
             FileClose(2)
             Me.Close()
         Else
             ' Shown when any row is out of range. The dialog is not closed, so the user can
-            ' correct the entry; style 16 shows the critical icon.
-            MsgBox("Niedopuszczalny zakres zmiany zakładu", 16, "JALLETOR")
+            ' correct the entry.
+            MsgBox("Niedopuszczalny zakres zmiany zakładu", vbCritical, "JALLETOR")
         End If
     End Sub
 

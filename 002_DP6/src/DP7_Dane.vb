@@ -625,20 +625,18 @@ n1:
         Select Case TypProf
             Case 11
                 rbtUklad2.Visible = True
-                ' Visible takes Integer values here, which convert implicitly: 0 means False and
-                ' any other number means True.
-                rbtUklad3.Visible = 0
-                rbtUklad4.Visible = 0
-                rbtUklad5.Visible = 1
-                rbtUklad6.Visible = 1
-                rbtUklad7.Visible = 1
-                rbtUklad8.Visible = 1
-                rbtUklad9.Visible = 1
-                rbtUklad10.Visible = 1
-                rbtUklad11.Visible = 1
-                rbtUklad12.Visible = 1
-                rbtUklad13.Visible = 1
-                rbtUklad14.Visible = 1
+                rbtUklad3.Visible = False
+                rbtUklad4.Visible = False
+                rbtUklad5.Visible = True
+                rbtUklad6.Visible = True
+                rbtUklad7.Visible = True
+                rbtUklad8.Visible = True
+                rbtUklad9.Visible = True
+                rbtUklad10.Visible = True
+                rbtUklad11.Visible = True
+                rbtUklad12.Visible = True
+                rbtUklad13.Visible = True
+                rbtUklad14.Visible = True
                 ' Type 11 hides systems 3 and 4, so a saved 3 becomes 14 and a saved 4 becomes 13.
                 ' The old button stays yellow but hidden until the next call resets it.
                 Select Case Uklad
@@ -655,16 +653,16 @@ n1:
                 rbtUklad2.Visible = True
                 rbtUklad3.Visible = True
                 rbtUklad4.Visible = True
-                rbtUklad5.Visible = 0
-                rbtUklad6.Visible = 0
-                rbtUklad7.Visible = 0
-                rbtUklad8.Visible = 0
-                rbtUklad9.Visible = 0
-                rbtUklad10.Visible = 0
-                rbtUklad11.Visible = 0
-                rbtUklad12.Visible = 0
-                rbtUklad13.Visible = 0
-                rbtUklad14.Visible = 0
+                rbtUklad5.Visible = False
+                rbtUklad6.Visible = False
+                rbtUklad7.Visible = False
+                rbtUklad8.Visible = False
+                rbtUklad9.Visible = False
+                rbtUklad10.Visible = False
+                rbtUklad11.Visible = False
+                rbtUklad12.Visible = False
+                rbtUklad13.Visible = False
+                rbtUklad14.Visible = False
                 ' The other types hide systems 5 to 14 and fold them back onto 1, 2, 3 or 4. For
                 ' example, Uklad 10 becomes 3 and Uklad 5 becomes 1.
                 Select Case Uklad
