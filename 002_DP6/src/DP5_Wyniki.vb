@@ -370,13 +370,13 @@ Public Class DP5_Wyniki
         Dim Stal1, Iwarb, Stat1, Ciag, Akcept As Integer
         Dim L1, Ciag1, Czesc_PIR As String
         Dim X(2) As Single
-        Dim [iS] As Integer
+        Dim i As Integer
         Dim ds As Single
         FileOpen(2, Application.StartupPath + "\PLY.cfg", OpenMode.Input)
         ' Only the exact value "S" in Ciag1 enables the Ciag and Akcept rows further down.
         Input(2, Ciag1)
         ' The two LineInput calls skip whole lines after the first field.
-        For [iS] = 1 To 2
+        For i = 1 To 2
             L1 = LineInput(2)
         Next
         Input(2, Stal1)
